@@ -1,0 +1,57 @@
+Partial Class Form2_xplot2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BottomToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents TopToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents RightToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents LeftToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents ContentPanel As System.Windows.Forms.ToolStripContentPanel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Refplot_unzoom_btn As System.Windows.Forms.Button
+    Friend WithEvents Refplot_zoom_btn As System.Windows.Forms.Button
+    Friend WithEvents Chart2 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents chart2_ToolStripStatus_X As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents chart2_ToolStripStatus_Y As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents btn_chart_title_add_ok As System.Windows.Forms.Button
+    Friend WithEvents btn_chart2_add_title As System.Windows.Forms.Button
+    Friend WithEvents tb_chart2_title As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox_chart2_legend As System.Windows.Forms.CheckBox
+    Friend WithEvents btn_chart2_clear_polygon As System.Windows.Forms.Button
+    Friend WithEvents btn_chart2_draw_polygon As System.Windows.Forms.Button
+    Friend WithEvents ToolStripStatusLabel_chart2_filename As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents btn_show_prospect_polygon As System.Windows.Forms.Button
+    Friend WithEvents DGV_chart2_draw_polygon As System.Windows.Forms.DataGridView
+    Friend WithEvents x_pick As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents y_pick As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btn_highlight_on_main_chart1 As System.Windows.Forms.Button
+    Friend WithEvents chart2_ToolStripStatus_area As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Xplot_ToolStripStatus_filename_eye As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatus_Xplot_grid_on_off As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents Main_SplitContainer_Xplot As System.Windows.Forms.SplitContainer
+    Friend WithEvents btn_xplot_show_hide_data_panel As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSplitButton_PolyPoint As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents AddedPolygonToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DrawnPolygonToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutsidePointsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectedPointsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chart2_ToolStripStatus_Pros_area As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ColourToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Colour_GridYToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Colour_GridXToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Colour_GridsXYToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Grid_YToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Grid_XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Grids_XYToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridLineStyleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Solid_LS_TSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Dash_LS_TSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Dashdot_LS_TSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Dashdotdot_LS_TSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Dot_LS_TSMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AP_Size As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AP_Size_plus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AP_Type As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,49 @@
+Partial Class Form2_xplot2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents AP_Colour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DP_Size As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DP_Size_plus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DP_Type As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DP_Colour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Size As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Size_plus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Type As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Colour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Size As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Size_plus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Type As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Colour As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Size_minus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Size_minus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DP_Size_minus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AP_Size_minus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Type_Square As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Type_Circle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Type_Diamond As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Type_Traingle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Type_Square As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Type_Circle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Type_Diamond As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Type_Traingle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Type_Cross As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Type_Cross As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AP_Type_Solid As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AP_Type_Dash As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AP_Type_Dashdot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AP_Type_Dashdotdot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AP_Type_Dot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DP_Type_Solid As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DP_Type_Dash As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DP_Type_Dashdot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DP_Type_Dashdotdot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DP_Type_Dot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Colour_AxisYToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Colour_AxisXToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Colour_AxesXYToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FontToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AxesTitleFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AxesTickLabelFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChartTitleFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Colour_ChartTitleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -4,5 +4,5 @@
 Public Class ControlData
     Public ControlName As String
     Public ControlProperty As String
-    Public ControlValue As String
+    Public ActualControlData As String
 End Class

@@ -560,19 +560,28 @@ Public Class MultiChart_3X1
     End Sub
 
     ''' <summary>
-    ''' Deletes all notes on the chosen chart.
+    ''' Deletes the selected notes on the chosen chart, or all its notes if none is selected.
     ''' </summary>
     Private Sub btn_multi_chart_delete_annotation_Click(sender As Object, e As EventArgs) Handles btn_multi_chart_delete_annotation.Click
         chart_no = cb_select_chart.SelectedIndex
         Select Case chart_no
             Case 0
-                ' Removes every note on the chosen chart, selected or not.
-                Multi_Chart_R1C1.Annotations.Clear()
+                delete_selected_annotations(Multi_Chart_R1C1)
             Case 1
-                Multi_Chart_R2C1.Annotations.Clear()
+                delete_selected_annotations(Multi_Chart_R2C1)
             Case 2
-                Multi_Chart_R3C1.Annotations.Clear()
+                delete_selected_annotations(Multi_Chart_R3C1)
         End Select
+    End Sub
+
+    Private Sub delete_selected_annotations(chart As DataVisualization.Charting.Chart)
+        Dim selected_notes = chart.Annotations.Where(Function(note) note.IsSelected).ToList()
+        If selected_notes.Count = 0 Then
+            chart.Annotations.Clear()
+        End If
+        For Each note In selected_notes
+            chart.Annotations.Remove(note)
+        Next
     End Sub
 
     ''' <summary>
@@ -870,8 +879,9 @@ Public Class MultiChart_3X1
             btn_plot_curves_to_chart.PerformClick()
         Next
         Me.Refresh()
-        ' Puts back the chart the user had selected before the loop.
+        ' Puts back the chart the user had selected before the loop, with its curve choices.
         chart_no = selected_chart_no
+        plotset_curve_index()
         cb_select_chart.SelectedIndex = selected_chart_no
     End Sub
     ''' <summary>

@@ -17,11 +17,10 @@ Partial Class Form2_xplot2
     Private x_data_set() As Double 'create single array variabel for x data
     Private y_data_set() As Double 'create single array variabel for y data
     ''' <summary>
-    ''' The outer and inner lists are both Nothing until created, so polygons can be added only
-    ''' after both exist. Each vertex is a System.Drawing.Point, which holds whole-number X and Y
-    ''' only.
+    ''' The outer list exists with the form; the inner list is Nothing until a polygon is started.
+    ''' Each vertex is a System.Drawing.Point, which holds whole-number X and Y only.
     ''' </summary>
-    Private chart2_Polygons As List(Of List(Of Point))
+    Private chart2_Polygons As New List(Of List(Of Point))
     Private chart2_NewPolygon As List(Of Point)
     ''' <summary>
     ''' Point is a structure, so this is never Nothing. Until assigned it is (0, 0), which looks the

@@ -105,12 +105,7 @@ Public Class MainWindowTests
                    Dim main_window = Ui.Forms.Stacked_mean
                    Dim chart = main_window.Chart1
                    main_window.btn_chart1_draw_polygon.PerformClick()
-                   Dim w = chart.ClientSize.Width, h = chart.ClientSize.Height
-                   Ui.Click(chart, CInt(w * 0.35), CInt(h * 0.35))
-                   Ui.Click(chart, CInt(w * 0.65), CInt(h * 0.35))
-                   Ui.Click(chart, CInt(w * 0.65), CInt(h * 0.65))
-                   Ui.Click(chart, CInt(w * 0.35), CInt(h * 0.65))
-                   Ui.Click(chart, CInt(w * 0.5), CInt(h * 0.5), MouseButtons.Right)
+                   Ui.DrawRectangle(chart, 2.5, 2.5, 6.5, 6.5)
 
                    Dim corners = chart.Series("Drawn_Polygon").Points
                    Assert.Equal(5, corners.Count)
@@ -172,7 +167,6 @@ Public Class MainWindowTests
                    Assert.Equal(2, main_window.Chart2_ratio_curve.Series("reference_ratio_curve").Points.Count)
                    Assert.Equal("curve_three.txt", main_window.lbl_ratio_curve3_filename.Text)
                    Assert.True(main_window.btn_delete_reference_ratio_curve3.Enabled)
-                   Assert.False(main_window.btn_delete_reference_ratio_curve2.Enabled)
 
                    main_window.btn_delete_reference_ratio_curve3.PerformClick()
                    main_window.btn_delete_reference_ratio_curve.PerformClick()

@@ -124,11 +124,42 @@ Friend Module Ui
         RunAnswering(Sub() Forms.Stacked_mean.OpenToolStripMenuItem.PerformClick(), ChooseFile(file_name))
     End Sub
 
+    Private Sub Raise(target As Control, handler As String, args As EventArgs)
+        GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {args})
+    End Sub
+
     ''' <summary>Raises a mouse press and release on a control at (x, y), as a click there does.</summary>
     Friend Sub Click(target As Control, x As Integer, y As Integer, Optional button As MouseButtons = MouseButtons.Left)
         Dim args As New MouseEventArgs(button, 1, x, y, 0)
-        For Each handler As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick", "OnClick"}
-            GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {If(handler = "OnClick", EventArgs.Empty, args)})
+        For Each handler As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            Raise(target, handler, args)
         Next
+        Raise(target, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Presses the left button at one point of a control, moves and releases it at another.</summary>
+    Friend Sub Drag(target As Control, from_point As Point, to_point As Point)
+        Raise(target, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, from_point.X, from_point.Y, 0))
+        Raise(target, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, to_point.X, to_point.Y, 0))
+        Raise(target, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, to_point.X, to_point.Y, 0))
+    End Sub
+
+    ''' <summary>The pixel of a chart axis at a value, found from two pixels' values.</summary>
+    Private Function PixelOf(axis As Windows.Forms.DataVisualization.Charting.Axis, value As Double) As Integer
+        Dim at_zero As Double = axis.PixelPositionToValue(0)
+        Return CInt((value - at_zero) / (axis.PixelPositionToValue(1000) - at_zero) * 1000)
+    End Function
+
+    ''' <summary>Clicks the corners of a rectangle, given in the chart's values, and closes the
+    ''' polygon with a right click.</summary>
+    Friend Sub DrawRectangle(chart As Windows.Forms.DataVisualization.Charting.Chart, x_low As Double, y_low As Double, x_high As Double, y_high As Double)
+        Dim area = chart.ChartAreas(0)
+        Dim left As Integer = PixelOf(area.AxisX, x_low), right As Integer = PixelOf(area.AxisX, x_high)
+        Dim bottom As Integer = PixelOf(area.AxisY, y_low), top As Integer = PixelOf(area.AxisY, y_high)
+        Click(chart, left, top)
+        Click(chart, right, top)
+        Click(chart, right, bottom)
+        Click(chart, left, bottom)
+        Click(chart, (left + right) \ 2, (top + bottom) \ 2, MouseButtons.Right)
     End Sub
 End Module

@@ -592,7 +592,7 @@ Partial Class Stacked_mean
         '
         Me.SplitContainer_main.Panel2.Controls.Add(Me.SplitContainer_charts)
         Me.SplitContainer_main.Size = New System.Drawing.Size(1264, 697)
-        Me.SplitContainer_main.SplitterDistance = 300
+        Me.SplitContainer_main.SplitterDistance = 280
         Me.SplitContainer_main.TabIndex = 3
         '
         'SplitContainer_data
@@ -667,7 +667,7 @@ Partial Class Stacked_mean
         Me.SplitContainer_charts.Panel2.Controls.Add(Me.Chart2_ratio_curve)
         Me.SplitContainer_charts.Panel2.Controls.Add(Me.FlowLayoutPanel_ratio_curves)
         Me.SplitContainer_charts.Size = New System.Drawing.Size(960, 697)
-        Me.SplitContainer_charts.SplitterDistance = 560
+        Me.SplitContainer_charts.SplitterDistance = 500
         Me.SplitContainer_charts.TabIndex = 0
         '
         'Chart1
@@ -821,7 +821,7 @@ Partial Class Stacked_mean
         'lbl_ratio_curve1_filename
         '
         Me.lbl_ratio_curve1_filename.Name = "lbl_ratio_curve1_filename"
-        Me.lbl_ratio_curve1_filename.Size = New System.Drawing.Size(300, 23)
+        Me.lbl_ratio_curve1_filename.Size = New System.Drawing.Size(220, 23)
         Me.lbl_ratio_curve1_filename.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'btn_delete_reference_ratio_curve
@@ -835,7 +835,7 @@ Partial Class Stacked_mean
         'lbl_ratio_curve2_filename
         '
         Me.lbl_ratio_curve2_filename.Name = "lbl_ratio_curve2_filename"
-        Me.lbl_ratio_curve2_filename.Size = New System.Drawing.Size(300, 23)
+        Me.lbl_ratio_curve2_filename.Size = New System.Drawing.Size(220, 23)
         Me.lbl_ratio_curve2_filename.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'btn_delete_reference_ratio_curve2
@@ -849,7 +849,7 @@ Partial Class Stacked_mean
         'lbl_ratio_curve3_filename
         '
         Me.lbl_ratio_curve3_filename.Name = "lbl_ratio_curve3_filename"
-        Me.lbl_ratio_curve3_filename.Size = New System.Drawing.Size(300, 23)
+        Me.lbl_ratio_curve3_filename.Size = New System.Drawing.Size(220, 23)
         Me.lbl_ratio_curve3_filename.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'btn_delete_reference_ratio_curve3
@@ -863,7 +863,7 @@ Partial Class Stacked_mean
         'lbl_ratio_curve4_filename
         '
         Me.lbl_ratio_curve4_filename.Name = "lbl_ratio_curve4_filename"
-        Me.lbl_ratio_curve4_filename.Size = New System.Drawing.Size(300, 23)
+        Me.lbl_ratio_curve4_filename.Size = New System.Drawing.Size(220, 23)
         Me.lbl_ratio_curve4_filename.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'btn_delete_reference_ratio_curve4
@@ -877,7 +877,7 @@ Partial Class Stacked_mean
         'lbl_ratio_curve5_filename
         '
         Me.lbl_ratio_curve5_filename.Name = "lbl_ratio_curve5_filename"
-        Me.lbl_ratio_curve5_filename.Size = New System.Drawing.Size(300, 23)
+        Me.lbl_ratio_curve5_filename.Size = New System.Drawing.Size(220, 23)
         Me.lbl_ratio_curve5_filename.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'btn_delete_reference_ratio_curve5
@@ -892,7 +892,7 @@ Partial Class Stacked_mean
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1264, 801)
+        Me.ClientSize = New System.Drawing.Size(1180, 760)
         Me.Controls.Add(Me.SplitContainer_main)
         Me.Controls.Add(Me.FlowLayoutPanel_levels)
         Me.Controls.Add(Me.FlowLayoutPanel_axes)

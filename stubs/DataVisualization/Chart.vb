@@ -163,6 +163,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         ''' <summary>Axis line, tick marks, labels, grid lines and title of one axis.</summary>
         Private Sub PaintAxis(g As Graphics, axis As Axis, plot As Rectangle)
+            Dim title As String = If(axis.Title, "")
             Dim low, high As Double
             axis.GetRange(low, high)
             Dim interval As Double = axis.Interval
@@ -194,15 +195,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Using linePen As New Pen(axis.LineColor)
                 If axis.IsX Then
                     g.DrawLine(linePen, plot.Left, plot.Bottom, plot.Right, plot.Bottom)
-                    TextRenderer.DrawText(g, axis.Title, axis.TitleFont, New Rectangle(plot.Left, plot.Bottom + 24, plot.Width, axis.TitleFont.Height + 2), axis.TitleForeColor, TextFormatFlags.HorizontalCenter)
+                    TextRenderer.DrawText(g, title, axis.TitleFont, New Rectangle(plot.Left, plot.Bottom + 24, plot.Width, axis.TitleFont.Height + 2), axis.TitleForeColor, TextFormatFlags.HorizontalCenter)
                 Else
                     g.DrawLine(linePen, plot.Left, plot.Top, plot.Left, plot.Bottom)
                     Dim state As GraphicsState = g.Save()
                     g.TranslateTransform(4, plot.Top + plot.Height / 2.0F)
                     g.RotateTransform(-90)
-                    Dim titleSize As SizeF = g.MeasureString(axis.Title, axis.TitleFont)
+                    Dim titleSize As SizeF = g.MeasureString(title, axis.TitleFont)
                     Using titleBrush As New SolidBrush(axis.TitleForeColor)
-                        g.DrawString(axis.Title, axis.TitleFont, titleBrush, -titleSize.Width / 2, 0)
+                        g.DrawString(title, axis.TitleFont, titleBrush, -titleSize.Width / 2, 0)
                     End Using
                     g.Restore(state)
                 End If

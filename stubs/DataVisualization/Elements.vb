@@ -192,7 +192,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                     For Each s As Series In Area.Chart.SeriesOf(Area)
                         For Each p As DataPoint In s.Points
                             Dim v As Double = If(IsX, p.XValue, p.YValues(0))
-                            If Not Double.IsNaN(v) Then
+                            If Not Double.IsNaN(v) AndAlso Not Double.IsInfinity(v) Then
                                 dataLow = Math.Min(dataLow, v)
                                 dataHigh = Math.Max(dataHigh, v)
                             End If
@@ -220,6 +220,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Friend Function ValueToPixel(value As Double, plot As Rectangle, low As Double, high As Double) As Single
             Dim fraction As Double = (value - low) / (high - low)
             Dim pixel As Double = If(IsX, plot.Left + fraction * plot.Width, plot.Bottom - fraction * plot.Height)
+            If Double.IsNaN(pixel) Then pixel = -100000.0
             Return CSng(Math.Max(-100000.0, Math.Min(100000.0, pixel)))
         End Function
     End Class

@@ -67,6 +67,7 @@ Public Class Stacked_mean
                 combo.Items.Clear()
                 combo.Items.AddRange(column_names)
             Next
+            ' Selecting the X and Y columns plots them (cb_axis_SelectedIndexChanged).
             cb_xaxis.SelectedIndex = 0
             cb_yaxis.SelectedIndex = Math.Min(1, column_names.Length - 1)
             cb_xaxis_xplot.SelectedIndex = 0
@@ -78,7 +79,6 @@ Public Class Stacked_mean
                 highlight_control.Enabled = False
                 highlight_control.Visible = False
             Next
-            Call Chartplot()
 
             For Each window_item As ToolStripMenuItem In {XplotToolStripMenuItem, SimpleOperationToolStripMenuItem, MultiChartToolStripMenuItem, BGReferencePlotToolStripMenuItem, EditBGToolStripMenuItem, EditOS1ToolStripMenuItem, EditOS2ToolStripMenuItem}
                 window_item.Enabled = True

@@ -156,15 +156,20 @@ Public Class Stacked_mean
     End Sub
 
     Public Sub OS1_plot_on_BG_Reference(ByVal level As Double)
-        BG_Reference_form.Chart1_BG_Reference.Series("Picked_OS1").Points.Clear()
-        BG_Reference_form.Chart1_BG_Reference.Series("Picked_OS1").Points.AddXY(Double.Parse(lbl_xaxis_min.Text), level)
-        BG_Reference_form.Chart1_BG_Reference.Series("Picked_OS1").Points.AddXY(Double.Parse(lbl_xaxis_max.Text), level)
+        Call plot_level_on_BG_Reference("Picked_OS1", level)
     End Sub
 
     Public Sub OS2_plot_on_BG_Reference(ByVal level As Double)
-        BG_Reference_form.Chart1_BG_Reference.Series("Picked_OS2").Points.Clear()
-        BG_Reference_form.Chart1_BG_Reference.Series("Picked_OS2").Points.AddXY(Double.Parse(lbl_xaxis_min.Text), level)
-        BG_Reference_form.Chart1_BG_Reference.Series("Picked_OS2").Points.AddXY(Double.Parse(lbl_xaxis_max.Text), level)
+        Call plot_level_on_BG_Reference("Picked_OS2", level)
+    End Sub
+
+    ''' <summary>
+    ''' A picked level on the BG Reference Plot: a flat line across the main chart's X range.
+    ''' </summary>
+    Private Sub plot_level_on_BG_Reference(series_name As String, level As Double)
+        BG_Reference_form.Chart1_BG_Reference.Series(series_name).Points.Clear()
+        BG_Reference_form.Chart1_BG_Reference.Series(series_name).Points.AddXY(Double.Parse(lbl_xaxis_min.Text), level)
+        BG_Reference_form.Chart1_BG_Reference.Series(series_name).Points.AddXY(Double.Parse(lbl_xaxis_max.Text), level)
     End Sub
 
     '#################################################################################

@@ -111,12 +111,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Using fill As New SolidBrush(Solid(area.BackColor, Solid(BackColor, Color.White)))
                 g.FillRectangle(fill, plot)
             End Using
-            PaintAxis(g, area.AxisX, plot)
-            PaintAxis(g, area.AxisY, plot)
-
             Dim xLow, xHigh, yLow, yHigh As Double
             area.AxisX.GetRange(xLow, xHigh)
             area.AxisY.GetRange(yLow, yHigh)
+            PaintAxis(g, area.AxisX, plot, xLow, xHigh)
+            PaintAxis(g, area.AxisY, plot, yLow, yHigh)
             Dim oldClip As Region = g.Clip
             g.SetClip(plot)
             g.SmoothingMode = SmoothingMode.AntiAlias
@@ -162,10 +161,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         ''' <summary>Axis line, tick marks, labels, grid lines and title of one axis.</summary>
-        Private Sub PaintAxis(g As Graphics, axis As Axis, plot As Rectangle)
+        Private Sub PaintAxis(g As Graphics, axis As Axis, plot As Rectangle, low As Double, high As Double)
             Dim title As String = If(axis.Title, "")
-            Dim low, high As Double
-            axis.GetRange(low, high)
             Dim interval As Double = axis.Interval
             If Not interval > 0 Then interval = axis.MajorGrid.Interval
             If Not interval > 0 OrElse (high - low) / interval > 50 Then

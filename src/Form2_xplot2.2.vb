@@ -40,7 +40,6 @@ Partial Public Class Form2_xplot2
             Dim inside_polygon_x(points_inside_polygon - 1), inside_polygon_y(points_inside_polygon - 1) As Double
             Dim j, k As Integer
 
-            Dim value_z(1) As Double
             j = 0
             k = 0
             For i = 0 To recordlength
@@ -57,23 +56,12 @@ Partial Public Class Form2_xplot2
                     k = k + 1
                 End If
             Next
-            ' value_z is a two-slot scratch array, so each axis limit is the min or max over both
-            ' groups together.
-            value_z(0) = outside_polygon_x.Min
-            value_z(1) = inside_polygon_x.Min
-            axis_x_xplot_min = value_z.Min
-
-            value_z(0) = outside_polygon_x.Max
-            value_z(1) = inside_polygon_x.Max
-            axis_x_xplot_max = value_z.Max
-
-            value_z(0) = outside_polygon_y.Min
-            value_z(1) = inside_polygon_y.Min
-            axis_y_xplot_min = value_z.Min
-
-            value_z(0) = outside_polygon_y.Max
-            value_z(1) = inside_polygon_y.Max
-            axis_y_xplot_max = value_z.Max
+            ' Each axis limit is the min or max over all plotted points, so either group may be
+            ' empty.
+            axis_x_xplot_min = x_data_set.Min
+            axis_x_xplot_max = x_data_set.Max
+            axis_y_xplot_min = y_data_set.Min
+            axis_y_xplot_max = y_data_set.Max
 
             ' Legend entries and the legend checkbox are switched on only when the polygon holds
             ' points. Otherwise they stay hidden, as set in chart2_setting_on_formload.
@@ -161,7 +149,7 @@ Partial Public Class Form2_xplot2
         Else
             ax_min = axmin
             ax_max = axmax
-            ax_interval = Math.Ceiling((axmax - axmin) / 5)
+            ax_interval = (axmax - axmin) / 5
         End If
 
         If Math.Abs(aymax - aymin) > 1 Then
@@ -171,7 +159,7 @@ Partial Public Class Form2_xplot2
         Else
             ay_min = aymin
             ay_max = aymax
-            ay_interval = Math.Ceiling((aymax - aymin) / 5)
+            ay_interval = (aymax - aymin) / 5
         End If
 
         Chart2.ChartAreas(0).AxisX.Minimum = ax_min

@@ -317,6 +317,8 @@ Partial Public Class Form2_xplot2
                         CheckBox_chart2_legend.Checked = False
                         CheckBox_chart2_legend.Visible = False
                         DrawnPolygonToolStripMenuItem.Enabled = False
+                        ' The reset ends drawing mode, as the close above does.
+                        Chart2.Cursor = Cursors.Arrow
                     End If
 
                     Call draw_selected_points_on_main_chart()

@@ -66,7 +66,7 @@ Partial Public Class Form2_xplot2
                     Stacked_mean.Chart1.Series("Xplot_selection_points").Points.AddXY(txt_x1, txt_y1)
 
                     ' color datagrid row if point within selection polygon bounds.
-                    If Stacked_mean.DataGridView1.Rows(j).DefaultCellStyle.BackColor = Color.GreenYellow Then
+                    If Stacked_mean.DataGridView1.Rows(j).DefaultCellStyle.BackColor = Color.GreenYellow Or Stacked_mean.DataGridView1.Rows(j).DefaultCellStyle.BackColor = Color.Orange Then
 
                         ' if previous not selected or not selected in expression then change color.
 
@@ -75,9 +75,8 @@ Partial Public Class Form2_xplot2
 
                     Else
 
-                        ' Any row that is not GreenYellow becomes Yellow, and only GreenYellow
-                        ' rows become Orange. A row already turned Orange by an earlier run is
-                        ' Orange, not GreenYellow, so a repeat run turns it Yellow.
+                        ' Any row that is not GreenYellow or Orange becomes Yellow; a row turned
+                        ' Orange by an earlier run stays Orange.
                         Stacked_mean.DataGridView1.Rows(j).DefaultCellStyle.BackColor = Color.Yellow
 
 

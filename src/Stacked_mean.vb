@@ -133,7 +133,7 @@ Public Class Stacked_mean
             MsgBox("Please enter numeric value only.", MsgBoxStyle.Critical, "Non Numeric Value Entered")
             Exit Sub
         End If
-        rotation_angle = Double.Parse(tb_rotation_angle.Text)
+        rotation_angle = CDbl(tb_rotation_angle.Text)
         Call Chartplot()
     End Sub
 
@@ -202,6 +202,7 @@ Public Class Stacked_mean
                 point_inside_status(i) = wn_PnPoly(data_point, polygon_x, polygon_y)
                 DataGridView1.Rows(i).DefaultCellStyle.BackColor = If(point_inside_status(i) <> 0, Color.GreenYellow, Color.White)
             Next
+            DataGridView1.Refresh()
             no_of_points_inside_polygon = point_inside_status.Count(Function(status) status <> 0)
 
             ' The last index of the arrays, less one, as Xplot passes it.
@@ -224,6 +225,7 @@ Public Class Stacked_mean
         For i = 0 To DataGridView1.RowCount - 2
             DataGridView1.Rows(i).DefaultCellStyle.BackColor = Color.White
         Next
+        DataGridView1.Refresh()
         chart1_ToolStripStatus_area.Visible = False
     End Sub
 

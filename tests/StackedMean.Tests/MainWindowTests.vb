@@ -66,6 +66,9 @@ Public Class MainWindowTests
                    Dim main_window = Ui.Forms.Stacked_mean
                    Assert.Equal({"Non Numeric Value Entered: Please enter numeric value only."}, messages)
                    Assert.Equal(90.0, main_window.rotation_angle)
+                   main_window.tb_rotation_angle.Text = "(45)"
+                   main_window.btn_rotation_angle_apply.PerformClick()
+                   Assert.Equal(-45.0, main_window.rotation_angle)
                    main_window.tb_rotation_angle.Text = "0"
                    main_window.btn_rotation_angle_apply.PerformClick()
                End Sub)
@@ -104,6 +107,8 @@ Public Class MainWindowTests
         Ui.Run(Sub()
                    Dim main_window = Ui.Forms.Stacked_mean
                    Dim chart = main_window.Chart1
+                   main_window.DataGridView1.CurrentCell = main_window.DataGridView1(0, 100)
+                   Assert.False(main_window.DataGridView1.BeginEdit(True))
                    main_window.btn_chart1_draw_polygon.PerformClick()
                    Ui.DrawRectangle(chart, 2.5, 2.5, 6.5, 6.5)
 

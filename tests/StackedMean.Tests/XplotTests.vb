@@ -1,11 +1,11 @@
 Public Class XplotTests
 
-    ''' <summary>Opens a 10 by 10 grid of points (columns A, B and C = A + B), optionally selects
-    ''' the middle of the main chart with a polygon, and opens Xplot on A and B.</summary>
+    ''' <summary>Opens a 10 by 10 grid of points (columns A, B, C = A + B and D = A / 10),
+    ''' optionally selects the middle of the main chart with a polygon, and opens Xplot on A and B.</summary>
     Private Shared Sub OpenXplot(Optional main_polygon As Boolean = False, Optional rotation As String = "0")
-        Dim lines As New List(Of String) From {"A B C"}
+        Dim lines As New List(Of String) From {"A B C D"}
         For i = 0 To 99
-            lines.Add((i Mod 10) & " " & (i \ 10) & " " & (i Mod 10 + i \ 10))
+            lines.Add((i Mod 10) & " " & (i \ 10) & " " & (i Mod 10 + i \ 10) & " 0." & (i Mod 10))
         Next
         Ui.OpenData(Ui.DataFile("xgrid.txt", lines.ToArray()))
         Ui.Run(Sub()
@@ -51,6 +51,16 @@ Public Class XplotTests
                    Assert.Equal(Color.Black, chart.ChartAreas(0).BackColor)
                    Assert.Equal(Color.White, chart.Series("Outside_Polygon").MarkerColor)
                    Assert.Equal("Xplot [XGRID]", Xplot.Text)
+
+                   ' Every row inside the main polygon, and a Y column whose span is under 1.
+                   Xplot.Close()
+                   main_window.cb_yaxis_xplot.SelectedIndex = 3
+                   main_window.btn_chart1_draw_polygon.PerformClick()
+                   Ui.DrawRectangle(main_window.Chart1, -0.5, -0.5, 9.5, 9.5)
+                   main_window.XplotToolStripMenuItem.PerformClick()
+                   Assert.Equal({100, 0}, {Xplot.Chart2.Series("Inside_Polygon").Points.Count, Xplot.Chart2.Series("Outside_Polygon").Points.Count})
+                   Dim axis_y = Xplot.Chart2.ChartAreas(0).AxisY
+                   Assert.Equal({0.0, 0.9, 0.18}, {axis_y.Minimum, axis_y.Maximum, Math.Round(axis_y.Interval, 9)})
                End Sub)
     End Sub
 
@@ -155,10 +165,10 @@ Public Class XplotTests
                    Xplot.btn_chart2_draw_polygon.PerformClick()
                    Dim w = Xplot.Chart2.ClientSize.Width, h = Xplot.Chart2.ClientSize.Height
                    Ui.Click(Xplot.Chart2, w \ 3, h \ 3)
-                   Ui.Click(Xplot.Chart2, w \ 2, h \ 2)
                    Ui.Click(Xplot.Chart2, w \ 2, h \ 3, MouseButtons.Right)
                    Assert.Equal(0, Xplot.Chart2.Series("Drawn_Polygon").Points.Count)
                    Assert.Equal(1, grid.RowCount)
+                   Assert.Equal(Cursors.Arrow, Xplot.Chart2.Cursor)
                    Assert.True(Xplot.btn_chart2_draw_polygon.Visible)
                    Assert.False(Xplot.chart2_ToolStripStatus_area.Visible)
                End Sub)
@@ -171,6 +181,7 @@ Public Class XplotTests
                    Dim main_window = Ui.Forms.Stacked_mean
                    Dim before = Enumerable.Range(0, 100).Select(Function(i) main_window.DataGridView1.Rows(i).DefaultCellStyle.BackColor).ToArray()
                    DrawXplotPolygon(1.5, 1.5, 5.5, 5.5)
+                   Xplot.btn_highlight_on_main_chart1.PerformClick()
                    Dim grid = Xplot.DGV_chart2_draw_polygon
                    Dim x_low = Math.Min(CDbl(grid(0, 0).Value), CDbl(grid(0, 2).Value)), x_high = Math.Max(CDbl(grid(0, 0).Value), CDbl(grid(0, 2).Value))
                    Dim y_low = Math.Min(CDbl(grid(1, 0).Value), CDbl(grid(1, 2).Value)), y_high = Math.Max(CDbl(grid(1, 0).Value), CDbl(grid(1, 2).Value))

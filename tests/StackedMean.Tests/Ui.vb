@@ -48,7 +48,9 @@ Friend Module Ui
     End Sub
 
     ''' <summary>Runs action on the UI thread; each modal dialog it opens is answered by the next of
-    ''' answers. Fails when a dialog that answers expect does not appear.</summary>
+    ''' answers. Fails when a dialog that answers expect does not appear. The answered dialogs are
+    ''' disposed here, on the UI thread: left to Mono's finalizer thread, they free their X
+    ''' resources while the UI thread draws, which can crash the run.</summary>
     Friend Sub RunAnswering(action As Action, ParamArray answers As Action(Of Form)())
         Run(Sub()
                 Dim pending As New Queue(Of Action(Of Form))(answers)
@@ -63,6 +65,9 @@ Friend Module Ui
                     timer.Start()
                     action()
                 End Using
+                For Each dialog As Form In answered
+                    dialog.Dispose()
+                Next
                 Assert.Empty(pending)
             End Sub)
     End Sub

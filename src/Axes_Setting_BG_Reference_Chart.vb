@@ -14,8 +14,10 @@ Public Class Axes_Setting_BG_Reference_Chart
                 MsgBox("Axis Y minimum value cannot be greater than Maximum value.", MsgBoxStyle.Information)
                 Exit Sub
             Else
-                ' Text is converted to Double on assignment, so an entry that fails here leaves
-                ' the axis values set before it already changed.
+                ' The limits are parsed above and both intervals here, before any axis value
+                ' changes, so a non-numeric entry leaves the chart as it was.
+                Double.Parse(tb_axis_x_interval_BGRC.Text)
+                Double.Parse(tb_axis_y_interval_BGRC.Text)
                 BG_Reference_form.Chart1_BG_Reference.ChartAreas(0).AxisX.Minimum = tb_axis_x_min_BGRC.Text
                 BG_Reference_form.Chart1_BG_Reference.ChartAreas(0).AxisX.Maximum = tb_axis_x_max_BGRC.Text
                 ' One interval drives grid lines, tick marks and labels, so all three stay

@@ -527,12 +527,12 @@ Partial Public Class Form2_xplot2
 
 
     Private Sub SP_Size_plus_Click(sender As Object, e As EventArgs) Handles SP_Size_plus.Click
-        ' The marker size is stepped by 1 with no upper or lower limit applied here.
+        ' The marker size is stepped by 1 with no upper limit; the minus item stops at zero.
         Chart2.Series("Inside_Polygon").MarkerSize += 1
     End Sub
 
     Private Sub SP_Size_minus_Click(sender As Object, e As EventArgs) Handles SP_Size_minus.Click
-        Chart2.Series("Inside_Polygon").MarkerSize -= 1
+        If Chart2.Series("Inside_Polygon").MarkerSize > 0 Then Chart2.Series("Inside_Polygon").MarkerSize -= 1
     End Sub
 
     Private Sub OP_Size_plus_Click(sender As Object, e As EventArgs) Handles OP_Size_plus.Click
@@ -540,18 +540,18 @@ Partial Public Class Form2_xplot2
     End Sub
 
     Private Sub OP_Size_minus_Click(sender As Object, e As EventArgs) Handles OP_Size_minus.Click
-        Chart2.Series("Outside_Polygon").MarkerSize -= 1
+        If Chart2.Series("Outside_Polygon").MarkerSize > 0 Then Chart2.Series("Outside_Polygon").MarkerSize -= 1
     End Sub
 
     '========================================
 
     Private Sub DP_Size_plus_Click(sender As Object, e As EventArgs) Handles DP_Size_plus.Click
-        ' The border width is stepped by 1 with no upper or lower limit applied here.
+        ' The border width is stepped by 1 with no upper limit; the minus item stops at zero.
         Chart2.Series("Drawn_Polygon").BorderWidth += 1
     End Sub
 
     Private Sub DP_Size_minus_Click(sender As Object, e As EventArgs) Handles DP_Size_minus.Click
-        Chart2.Series("Drawn_Polygon").BorderWidth -= 1
+        If Chart2.Series("Drawn_Polygon").BorderWidth > 0 Then Chart2.Series("Drawn_Polygon").BorderWidth -= 1
     End Sub
 
     '=========================================
@@ -562,7 +562,7 @@ Partial Public Class Form2_xplot2
     End Sub
 
     Private Sub AP_Size_minus_Click(sender As Object, e As EventArgs) Handles AP_Size_minus.Click
-        Chart2.Series("Prospect_Polygon").BorderWidth -= 1
+        If Chart2.Series("Prospect_Polygon").BorderWidth > 0 Then Chart2.Series("Prospect_Polygon").BorderWidth -= 1
     End Sub
 
 

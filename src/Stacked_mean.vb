@@ -352,7 +352,7 @@ Public Class Stacked_mean
     End Sub
 
     Private Sub bt_highlighted_data_sizeminus_Click(sender As Object, e As EventArgs) Handles bt_highlighted_data_sizeminus.Click
-        Chart1.Series("Xplot_selection_points").MarkerSize -= 1
+        If Chart1.Series("Xplot_selection_points").MarkerSize > 0 Then Chart1.Series("Xplot_selection_points").MarkerSize -= 1
     End Sub
 
     Private Sub pb_highlighted_data_colour_Click(sender As Object, e As EventArgs) Handles pb_highlighted_data_colour.Click

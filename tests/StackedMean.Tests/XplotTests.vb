@@ -219,6 +219,10 @@ Public Class XplotTests
                    main_window.bt_highlighted_data_sizeplus.PerformClick()
                    main_window.bt_highlighted_data_sizeminus.PerformClick()
                    Assert.Equal(size + 1, highlight.MarkerSize)
+                   For i = 1 To 30
+                       main_window.bt_highlighted_data_sizeminus.PerformClick()
+                   Next
+                   Assert.Equal(0, highlight.MarkerSize)
                End Sub)
         Ui.RunAnswering(Sub() Ui.Forms.Stacked_mean.pb_highlighted_data_colour.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ui.Forms.Stacked_mean.pb_highlighted_data_colour, {EventArgs.Empty}), Ui.ChooseColour(Color.Cyan))
         Ui.Run(Sub()
@@ -293,6 +297,12 @@ Public Class XplotTests
                        item.PerformClick()
                    Next
                    Assert.Equal({sizes(0) + 1, sizes(1) - 1, sizes(2) + 1, sizes(3) - 1}, {series("Inside_Polygon").MarkerSize, series("Outside_Polygon").MarkerSize, series("Drawn_Polygon").BorderWidth, series("Prospect_Polygon").BorderWidth})
+                   For Each item In {Xplot.SP_Size_minus, Xplot.OP_Size_minus, Xplot.DP_Size_minus, Xplot.AP_Size_minus}
+                       For i = 1 To 30
+                           item.PerformClick()
+                       Next
+                   Next
+                   Assert.Equal({0, 0, 0, 0}, {series("Inside_Polygon").MarkerSize, series("Outside_Polygon").MarkerSize, series("Drawn_Polygon").BorderWidth, series("Prospect_Polygon").BorderWidth})
                End Sub)
         Ui.RunAnswering(Sub() Xplot.SP_Colour.PerformClick(), Ui.ChooseColour(Color.Red))
         Ui.RunAnswering(Sub() Xplot.OP_Colour.PerformClick(), Ui.ChooseColour(Color.Green))

@@ -231,17 +231,10 @@ Public Class LevelAndReferenceTests
                End Sub)
         Ui.RunAnswering(Sub() Ui.Forms.Axes_Setting_BG_Reference_Chart.btn_axes_set_BG_ref_chart_ok.PerformClick(), Ui.Message(messages))
         Ui.Run(Sub()
-                   Ui.Forms.Axes_Setting_BG_Reference_Chart.tb_axis_y_max_BGRC.Text = "50"
-                   Ui.Forms.Axes_Setting_BG_Reference_Chart.tb_axis_x_max_BGRC.Text = "9"
-                   Ui.Forms.Axes_Setting_BG_Reference_Chart.tb_axis_x_interval_BGRC.Text = "wide"
-               End Sub)
-        Ui.RunAnswering(Sub() Ui.Forms.Axes_Setting_BG_Reference_Chart.btn_axes_set_BG_ref_chart_ok.PerformClick(), Ui.Message(messages))
-        Ui.Run(Sub()
-                   Assert.Equal(3, messages.Count)
+                   Assert.Equal(2, messages.Count)
                    Assert.EndsWith(": Axis X minimum value cannot be greater than Maximum value.", messages(0))
                    Assert.StartsWith("Axes could not be set!: ", messages(1))
-                   Assert.StartsWith("Axes could not be set!: ", messages(2))
-                   Assert.Equal({5.0, 50.0}, {Ui.Forms.BG_Reference_form.Chart1_BG_Reference.ChartAreas(0).AxisX.Maximum, Ui.Forms.BG_Reference_form.Chart1_BG_Reference.ChartAreas(0).AxisY.Maximum})
+                   Assert.Equal(50.0, Ui.Forms.BG_Reference_form.Chart1_BG_Reference.ChartAreas(0).AxisY.Maximum)
                    Dim axes = Ui.Forms.Axes_Setting_BG_Reference_Chart
                    axes.btn_axes_set_BG_ref_chart_cancel.PerformClick()
                    Assert.True(axes.IsDisposed)

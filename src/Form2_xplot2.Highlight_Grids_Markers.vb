@@ -164,7 +164,7 @@ Partial Public Class Form2_xplot2
     ''' Master toggle. It sets both single-axis items, both grids and all the grid colour and style
     ''' items to the same state, so the three check marks stay consistent.
     ''' </summary>
-    Private Sub Axes_XYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Grids_XYToolStripMenuItem.Click
+    Private Sub Grids_XYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Grids_XYToolStripMenuItem.Click
 
         If Grids_XYToolStripMenuItem.CheckState = CheckState.Unchecked Then
 
@@ -199,7 +199,7 @@ Partial Public Class Form2_xplot2
     ''' Turning the X grid on marks the XY item only if Y is already on. Turning X off always clears
     ''' the XY item and disables its colour item, because both grids are no longer shown.
     ''' </summary>
-    Private Sub Axes_XToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Grid_XToolStripMenuItem.Click
+    Private Sub Grid_XToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Grid_XToolStripMenuItem.Click
 
         If Grid_XToolStripMenuItem.CheckState = CheckState.Unchecked Then
 
@@ -229,7 +229,7 @@ Partial Public Class Form2_xplot2
     ''' Mirror of the X handler with the axes swapped. The XY item is checked only when both single
     ''' grids are checked.
     ''' </summary>
-    Private Sub Axes_YToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Grid_YToolStripMenuItem.Click
+    Private Sub Grid_YToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Grid_YToolStripMenuItem.Click
 
 
         If Grid_YToolStripMenuItem.CheckState = CheckState.Unchecked Then
@@ -258,7 +258,7 @@ Partial Public Class Form2_xplot2
     ''' <summary>
     ''' One colour is applied to both major grids, replacing any separate X or Y colours.
     ''' </summary>
-    Private Sub Colour_XYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Colour_GridsXYToolStripMenuItem.Click
+    Private Sub Colour_GridsXYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Colour_GridsXYToolStripMenuItem.Click
 
         Dim ColorDialogBox As New ColorDialog
 
@@ -273,7 +273,7 @@ Partial Public Class Form2_xplot2
 
     End Sub
 
-    Private Sub Colour_XToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Colour_GridXToolStripMenuItem.Click
+    Private Sub Colour_GridXToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Colour_GridXToolStripMenuItem.Click
 
         Dim ColorDialogBox As New ColorDialog
 
@@ -287,7 +287,7 @@ Partial Public Class Form2_xplot2
 
     End Sub
 
-    Private Sub Colour_YToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Colour_GridYToolStripMenuItem.Click
+    Private Sub Colour_GridYToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Colour_GridYToolStripMenuItem.Click
 
         Dim ColorDialogBox As New ColorDialog
 

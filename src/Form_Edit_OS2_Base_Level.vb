@@ -13,7 +13,7 @@ Public Class Form_Edit_OS2_Base_Level
     ''' Applies, then closes; the dialog closes even when the entry was rejected, since
     ''' OS2_Base_change returns no result.
     ''' </summary>
-    Private Sub tb_OS1_base_level_edit_Click(sender As Object, e As EventArgs) Handles btn_base_level_edit_ok.Click
+    Private Sub btn_base_level_edit_ok_Click(sender As Object, e As EventArgs) Handles btn_base_level_edit_ok.Click
         OS2_Base_change()
         Me.Close()
     End Sub
@@ -70,7 +70,7 @@ Public Class Form_Edit_OS2_Base_Level
         End Try
     End Sub
 
-    Private Sub Form_Edit_OS1_Base_Level_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Edit_OS2_Base_Level_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Starts from the level currently shown on the main window.
         tb_OS2_base_level_edit.Text = Stacked_mean.lbl_gas_base.Text

@@ -1,5 +1,5 @@
 Public Class Input_Data_Operation
-    Private Sub Input_Data_Negation_Load(sender As Object, e As EventArgs) _
+    Private Sub Input_Data_Operation_Load(sender As Object, e As EventArgs) _
         Handles MyBase.Load
         Dim xc_number_of_variable, i As Integer
         xc_number_of_variable = Stacked_mean.cb_xaxis.Items.Count

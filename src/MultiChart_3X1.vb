@@ -25,7 +25,7 @@ Public Class MultiChart_3X1
     ''' Fills the curve combos, copies axes and colours from the main ratio chart, then selects the
     ''' top chart.
     ''' </summary>
-    Private Sub MultiChart_X21_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub MultiChart_3X1_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Text = "MultiChart(3X1) [" + UCase(Stacked_mean.lbl_FileName_without_Extension.Text) + "]"
         cb_select_curve1.Items.Clear()
         cb_select_curve2.Items.Clear()

@@ -30,13 +30,7 @@ Public Class BG_Reference_form
             Stacked_mean.OS2_plot_on_BG_Reference(Double.Parse(Stacked_mean.lbl_gas_base.Text))
         End If
 
-        Dim my_splitted_Line1_file As String() = Split(Stacked_mean.ToolStripStatusLabel_filename.Text, "\")
-        Dim my_splitted_Line2_file As String() = Split(my_splitted_Line1_file(my_splitted_Line1_file.Length - 1), ".")
-
         Me.Text = "BG Reference Plot [" & UCase(Stacked_mean.lbl_FileName_without_Extension.Text) & "]"
-
-        my_splitted_Line1_file = Nothing
-        my_splitted_Line2_file = Nothing
     End Sub
 
     Private Sub Chart1_BG_Reference_DoubleClick(sender As Object, e As EventArgs) Handles Chart1_BG_Reference.DoubleClick

@@ -274,9 +274,6 @@ Partial Public Class Form2_xplot2
                         chart2_ToolStripStatus_area.Visible = True
                         chart2_ToolStripStatus_area.Text = "Area = " & drawn_polygon_area.ToString("G12", Globalization.NumberFormatInfo.CurrentInfo)
 
-
-                        drawn_polygon_point_x = Nothing
-                        drawn_polygon_point_y = Nothing
                         CheckBox_chart2_legend.Checked = True
                         CheckBox_chart2_legend.Visible = True
 

@@ -119,14 +119,8 @@ Partial Public Class Form2_xplot2
 
         '+++++++++++++++++= toolstripo adding path +++++++++++++++= '
         ToolStripStatusLabel_chart2_filename.Text = Stacked_mean.ToolStripStatusLabel_filename.Text
-        '---- prepare string to split ----
-        Dim a1(), a2() As String
-        a1 = Split(ToolStripStatusLabel_chart2_filename.Text, "\")
-        a2 = Split(a1(a1.Length - 1), ".")
 
         Me.Text = "Xplot " & "[" & UCase(Stacked_mean.lbl_FileName_without_Extension.Text) & "]"
-        a1 = Nothing
-        a2 = Nothing
 
         ' The font is taken from the main screen at load, and later changes there are not picked
         ' up.

@@ -58,12 +58,7 @@ Public Class Form_Edit_OS1_Base_Level
 
     Private Sub Form_Edit_OS1_Base_Level_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         tb_OS1_base_level_edit.Text = Stacked_mean.lbl_oil_base.Text
-        Dim split_path() As String = Split(Stacked_mean.ToolStripStatusLabel_filename.Text, "\")
-        Dim split2() As String = Split(split_path(split_path.Length - 1), ".")
-        'split_path(split_path.Length - 1) = contain filename with extension
         Me.Text = "Edit OS1 [" & UCase(Stacked_mean.lbl_FileName_without_Extension.Text) & "]"
-        split_path = Nothing
-        split2 = Nothing
 
         Call Edit_OS1_Base_Level_Form_colour()
     End Sub

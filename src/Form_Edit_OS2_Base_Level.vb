@@ -74,12 +74,8 @@ Public Class Form_Edit_OS2_Base_Level
 
         ' Starts from the level currently shown on the main window.
         tb_OS2_base_level_edit.Text = Stacked_mean.lbl_gas_base.Text
-        Dim lstr_file() As String = Split(Stacked_mean.ToolStripStatusLabel_filename.Text, "\")
-        Dim lstr_file_without_extension() As String = Split(lstr_file(lstr_file.Length - 1), ".")
 
         Me.Text = "Edit OS2 [" & UCase(Stacked_mean.lbl_FileName_without_Extension.Text) & "]"
-        lstr_file = Nothing
-        lstr_file_without_extension = Nothing
 
         ' Form color   
         Edit_OS2_Base_Level_Form_colour()

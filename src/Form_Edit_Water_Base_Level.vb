@@ -61,14 +61,7 @@ Public Class Form_Edit_Water_Base_Level
 
     Private Sub Form_Edit_Water_Base_Level_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.tb_base_level_edit.Text = Stacked_mean.lbl_water_base.Text
-
-        Dim successen() As String = Split(Stacked_mean.ToolStripStatusLabel_filename.Text, "\")
-        Dim FileName_without_Extension() As String = Split(successen(successen.Length - 1), ".")
         Me.Text = "Edit BG [" & UCase(Stacked_mean.lbl_FileName_without_Extension.Text) & "]"
-
-        'set split array to nothing to release the memory
-        successen = Nothing
-        FileName_without_Extension = Nothing
 
         Call Edit_Water_Base_Level_Form_colour()
     End Sub

@@ -13,13 +13,7 @@ Public Class Input_Data_Operation
         cb_input_column_multiplication.SelectedIndex = 0
         cb_input_column_shift.SelectedIndex = 0
 
-        Dim fileName_withoutExtension() As String
-        Dim fileName() As String
-        fileName = Split(Stacked_mean.ToolStripStatusLabel_filename.Text, "\")
-        fileName_withoutExtension = Split(fileName(fileName.Length - 1), ".")
         Me.Text = "Simple Operation [" + UCase(Stacked_mean.lbl_FileName_without_Extension.Text) + "]"
-        fileName = Nothing
-        fileName_withoutExtension = Nothing
     End Sub
 
     Private Sub btn_run_multiplication_Click(sender As Object, e As EventArgs) _
@@ -69,7 +63,6 @@ Public Class Input_Data_Operation
                 Stacked_mean.DataGridView1.Rows.Add(select_column.Split(vbTab))
                 Stacked_mean.ToolStripProgressBar1.Value = ((xc_number + xc_index) / 2)
             Next xc_index
-            multiply_array = Nothing
             Stacked_mean.Chartplot()
             Stacked_mean.ToolStripProgressBar1.Value = 0
         Catch ex As Exception
@@ -129,7 +122,6 @@ Public Class Input_Data_Operation
                 Stacked_mean.DataGridView1.Rows.Add(select_column.Split(vbTab))
                 Stacked_mean.ToolStripProgressBar1.Value = ((xc_number + xc_index) / 2)
             Next xc_index
-            shift_array = Nothing
             Stacked_mean.Chartplot()
             Stacked_mean.ToolStripProgressBar1.Value = 0
         Catch ex As Exception

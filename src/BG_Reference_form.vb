@@ -66,7 +66,7 @@ Public Class BG_Reference_form
             Try
                 'Open and read the selected file. 
                 file_content = openfile_dialog.FileName()
-                Dim strFile As String = IO.File.ReadAllText(file_content)
+                Dim strFile As String
 
                 ' This is the last data row index, not a count; e.g. 11 lines with a header gives
                 ' 9, for rows 0 to 9.
@@ -95,9 +95,9 @@ Public Class BG_Reference_form
                     strFile = strRow
                     ' Every line, the header included, is split before the check, so each needs at
                     ' least three fields or the load fails.
-                    x_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries).GetValue(0).ToString
-                    y1_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries).GetValue(1).ToString
-                    y2_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries).GetValue(2).ToString
+                    x_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(0)
+                    y1_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(1)
+                    y2_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(2)
                     If openfile_dialog.FilterIndex = 1 And back_slashes_count > 0 Then
                         myArray(ip, 0) = Double.Parse(x_values)
                         myArray(ip, 1) = Double.Parse(y1_values)

@@ -130,7 +130,7 @@ Partial Public Class Form2_xplot2
             Chart2.Series("Prospect_Polygon").IsVisibleInLegend = True
         Else
             Chart2.Series("Prospect_Polygon").Points.Clear()
-            Chart2.Series(2).IsVisibleInLegend = False
+            Chart2.Series("Prospect_Polygon").IsVisibleInLegend = False
             chart2_ToolStripStatus_Pros_area.Visible = False
             AddedPolygonToolStripMenuItem.Enabled = False
 

@@ -32,8 +32,8 @@ Public Class Form_Edit_OS1_Base_Level
                     .Chart1.Series("On-Structure1 Pick").Points.AddXY(CDbl(.lbl_xaxis_max.Text), var_OS1_Base)
                     ' The oil label is written before the ratios because both ratio steps read it
                     ' back. G8 in the current culture keeps it parseable by CDbl.
-                    .lbl_oil_base.Text = CDbl(var_OS1_Base).ToString("G8", Globalization.NumberFormatInfo.CurrentInfo)
-                    If (CType(.lbl_water_base.Text, Object) IsNot Nothing) And (CType(.lbl_oil_base.Text, Object) IsNot Nothing) And (CType(.lbl_gas_base.Text, Object) IsNot Nothing) Then
+                    .lbl_oil_base.Text = var_OS1_Base.ToString("G8", Globalization.NumberFormatInfo.CurrentInfo)
+                    If .lbl_water_base.Text IsNot Nothing And .lbl_oil_base.Text IsNot Nothing And .lbl_gas_base.Text IsNot Nothing Then
                         ' With an empty or zero water level, the oil/water ratio label keeps its
                         ' previous value.
                         If (.lbl_water_base.Text <> "") AndAlso (CDbl(.lbl_water_base.Text) <> 0) Then

@@ -15,7 +15,7 @@ Module Module_Find_Form_Controls
                 Dim ent3 As New ControlData With {
                 .ControlName = c.Name,
                 .ControlProperty = ("Text"),
-                .ActualControlData = (c.Text.ToString)}
+                .ActualControlData = (c.Text)}
                 EntityData_of_FormContols.Add(ent3)
             ElseIf TypeOf c Is ComboBox Then
                 Dim cboInput As ComboBox = c
@@ -34,7 +34,7 @@ Module Module_Find_Form_Controls
                     Dim ent3 As New ControlData With {
                    .ControlName = c.Name,
                    .ControlProperty = ("Text"),
-                   .ActualControlData = (lblInput.Text.ToString)}
+                   .ActualControlData = (lblInput.Text)}
                     EntityData_of_FormContols.Add(ent3)
 
                 End If

@@ -340,7 +340,7 @@ Public Class MultiChart_3X1
         ' reference curve.
         curve1name = final_added_curves(cb_select_curve1.SelectedIndex - 1)
         Dim no_of_points As Integer
-        no_of_points = Stacked_mean.Chart2_ratio_curve.Series(curve1name.ToString).Points.Count - 1
+        no_of_points = Stacked_mean.Chart2_ratio_curve.Series(curve1name).Points.Count - 1
         Dim i As Integer = 0
         ' Cleared first so that plotting again replaces the old points instead of appending to
         ' them.
@@ -403,7 +403,7 @@ Public Class MultiChart_3X1
         Dim curve1name As String
         curve1name = final_added_curves(cb_select_curve1.SelectedIndex - 1)
         Dim no_of_points As Integer
-        no_of_points = Stacked_mean.Chart2_ratio_curve.Series(curve1name.ToString).Points.Count - 1
+        no_of_points = Stacked_mean.Chart2_ratio_curve.Series(curve1name).Points.Count - 1
         Dim i As Integer = 0
         Multi_Chart_R2C1.Series("Curve1").Points.Clear()
         For i = 0 To no_of_points
@@ -459,7 +459,7 @@ Public Class MultiChart_3X1
         Dim curve1name As String
         curve1name = final_added_curves(cb_select_curve1.SelectedIndex - 1)
         Dim no_of_points As Integer
-        no_of_points = Stacked_mean.Chart2_ratio_curve.Series(curve1name.ToString).Points.Count - 1
+        no_of_points = Stacked_mean.Chart2_ratio_curve.Series(curve1name).Points.Count - 1
         Dim i As Integer = 0
         Multi_Chart_R3C1.Series("Curve1").Points.Clear()
         For i = 0 To no_of_points
@@ -599,13 +599,9 @@ Public Class MultiChart_3X1
             Case 0
                 Dim _anno_count As Integer = Multi_Chart_R1C1.Annotations.Count
                 If fd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    Dim anno_state As Integer = 0
                     Dim chack_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
-                        ' Boolean.GetHashCode returns 1 for True and 0 for False, so anno_state =
-                        ' 1 means this note is selected on the chart.
-                        anno_state = Multi_Chart_R1C1.Annotations(i).IsSelected.GetHashCode
-                        If anno_state = 1 Then
+                        If Multi_Chart_R1C1.Annotations(i).IsSelected Then
                             Multi_Chart_R1C1.Annotations(i).Font = fd.Font
                             chack_selected_state = True
                         End If
@@ -623,11 +619,9 @@ Public Class MultiChart_3X1
             Case 1
                 Dim _anno_count As Integer = Multi_Chart_R2C1.Annotations.Count
                 If fd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    Dim anno_state As Integer = 0
                     Dim chack_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
-                        anno_state = Multi_Chart_R2C1.Annotations(i).IsSelected.GetHashCode
-                        If anno_state = 1 Then
+                        If Multi_Chart_R2C1.Annotations(i).IsSelected Then
                             Multi_Chart_R2C1.Annotations(i).Font = fd.Font
                             chack_selected_state = True
                         End If
@@ -642,11 +636,9 @@ Public Class MultiChart_3X1
             Case 2
                 Dim _anno_count As Integer = Multi_Chart_R3C1.Annotations.Count
                 If fd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    Dim anno_state As Integer = 0
                     Dim chack_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
-                        anno_state = Multi_Chart_R3C1.Annotations(i).IsSelected.GetHashCode
-                        If anno_state = 1 Then
+                        If Multi_Chart_R3C1.Annotations(i).IsSelected Then
                             Multi_Chart_R3C1.Annotations(i).Font = fd.Font
                             chack_selected_state = True
                         End If
@@ -677,11 +669,9 @@ Public Class MultiChart_3X1
             Case 0
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R1C1.Annotations.Count
-                    Dim anno_state As Integer = 0
                     Dim chack_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
-                        anno_state = Multi_Chart_R1C1.Annotations(i).IsSelected.GetHashCode
-                        If anno_state = 1 Then
+                        If Multi_Chart_R1C1.Annotations(i).IsSelected Then
                             Multi_Chart_R1C1.Annotations(i).ForeColor = cd.Color
                             chack_selected_state = True
                         End If
@@ -697,11 +687,9 @@ Public Class MultiChart_3X1
             Case 1
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R2C1.Annotations.Count
-                    Dim anno_state As Integer = 0
                     Dim chack_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
-                        anno_state = Multi_Chart_R2C1.Annotations(i).IsSelected.GetHashCode
-                        If anno_state = 1 Then
+                        If Multi_Chart_R2C1.Annotations(i).IsSelected Then
                             Multi_Chart_R2C1.Annotations(i).ForeColor = cd.Color
                             chack_selected_state = True
                         End If
@@ -715,11 +703,9 @@ Public Class MultiChart_3X1
             Case 2
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R3C1.Annotations.Count
-                    Dim anno_state As Integer = 0
                     Dim chack_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
-                        anno_state = Multi_Chart_R3C1.Annotations(i).IsSelected.GetHashCode
-                        If anno_state = 1 Then
+                        If Multi_Chart_R3C1.Annotations(i).IsSelected Then
                             Multi_Chart_R3C1.Annotations(i).ForeColor = cd.Color
                             chack_selected_state = True
                         End If
@@ -747,11 +733,9 @@ Public Class MultiChart_3X1
             Case 0
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R1C1.Annotations.Count
-                    Dim anno_state As Integer = 0
                     Dim chack_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
-                        anno_state = Multi_Chart_R1C1.Annotations(i).IsSelected.GetHashCode
-                        If anno_state = 1 Then
+                        If Multi_Chart_R1C1.Annotations(i).IsSelected Then
                             Multi_Chart_R1C1.Annotations(i).BackColor = cd.Color
                             chack_selected_state = True
                         End If
@@ -765,11 +749,9 @@ Public Class MultiChart_3X1
             Case 1
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R2C1.Annotations.Count
-                    Dim anno_state As Integer = 0
                     Dim chack_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
-                        anno_state = Multi_Chart_R2C1.Annotations(i).IsSelected.GetHashCode
-                        If anno_state = 1 Then
+                        If Multi_Chart_R2C1.Annotations(i).IsSelected Then
                             Multi_Chart_R2C1.Annotations(i).BackColor = cd.Color
                             chack_selected_state = True
                         End If
@@ -783,11 +765,9 @@ Public Class MultiChart_3X1
             Case 2
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R3C1.Annotations.Count
-                    Dim anno_state As Integer = 0
                     Dim chack_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
-                        anno_state = Multi_Chart_R3C1.Annotations(i).IsSelected.GetHashCode
-                        If anno_state = 1 Then
+                        If Multi_Chart_R3C1.Annotations(i).IsSelected Then
                             Multi_Chart_R3C1.Annotations(i).BackColor = cd.Color
                             chack_selected_state = True
                         End If
@@ -811,11 +791,9 @@ Public Class MultiChart_3X1
         Select Case chart_no
             Case 0
                 Dim _anno_count As Integer = Multi_Chart_R1C1.Annotations.Count
-                Dim anno_state As Integer = 0
                 Dim chack_selected_state As Boolean = False
                 For i = 0 To _anno_count - 1
-                    anno_state = Multi_Chart_R1C1.Annotations(i).IsSelected.GetHashCode
-                    If anno_state = 1 Then
+                    If Multi_Chart_R1C1.Annotations(i).IsSelected Then
                         Multi_Chart_R1C1.Annotations(i).BackColor = Color.Transparent
                         chack_selected_state = True
                     End If
@@ -827,11 +805,9 @@ Public Class MultiChart_3X1
                 End If
             Case 1
                 Dim _anno_count As Integer = Multi_Chart_R2C1.Annotations.Count
-                Dim anno_state As Integer = 0
                 Dim chack_selected_state As Boolean = False
                 For i = 0 To _anno_count - 1
-                    anno_state = Multi_Chart_R2C1.Annotations(i).IsSelected.GetHashCode
-                    If anno_state = 1 Then
+                    If Multi_Chart_R2C1.Annotations(i).IsSelected Then
                         Multi_Chart_R2C1.Annotations(i).BackColor = Color.Transparent
                         chack_selected_state = True
                     End If
@@ -843,11 +819,9 @@ Public Class MultiChart_3X1
                 End If
             Case 2
                 Dim _anno_count As Integer = Multi_Chart_R3C1.Annotations.Count
-                Dim anno_state As Integer = 0
                 Dim chack_selected_state As Boolean = False
                 For i = 0 To _anno_count - 1
-                    anno_state = Multi_Chart_R3C1.Annotations(i).IsSelected.GetHashCode
-                    If anno_state = 1 Then
+                    If Multi_Chart_R3C1.Annotations(i).IsSelected Then
                         Multi_Chart_R3C1.Annotations(i).BackColor = Color.Transparent
                         chack_selected_state = True
                     End If

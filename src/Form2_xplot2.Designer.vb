@@ -90,7 +90,7 @@ Partial Class Form2_xplot2
         Me.OP_Type_Square = New System.Windows.Forms.ToolStripMenuItem()
         Me.OP_Type_Circle = New System.Windows.Forms.ToolStripMenuItem()
         Me.OP_Type_Diamond = New System.Windows.Forms.ToolStripMenuItem()
-        Me.OP_Type_Traingle = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OP_Type_Triangle = New System.Windows.Forms.ToolStripMenuItem()
         Me.OP_Type_Cross = New System.Windows.Forms.ToolStripMenuItem()
         Me.OP_Colour = New System.Windows.Forms.ToolStripMenuItem()
         Me.SelectedPointsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -101,7 +101,7 @@ Partial Class Form2_xplot2
         Me.SP_Type_Square = New System.Windows.Forms.ToolStripMenuItem()
         Me.SP_Type_Circle = New System.Windows.Forms.ToolStripMenuItem()
         Me.SP_Type_Diamond = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SP_Type_Traingle = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SP_Type_Triangle = New System.Windows.Forms.ToolStripMenuItem()
         Me.SP_Type_Cross = New System.Windows.Forms.ToolStripMenuItem()
         Me.SP_Colour = New System.Windows.Forms.ToolStripMenuItem()
         Me.chart2_ToolStripStatus_area = New System.Windows.Forms.ToolStripStatusLabel()
@@ -795,7 +795,7 @@ Partial Class Form2_xplot2
         '
         'OP_Type
         '
-        Me.OP_Type.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OP_Type_Square, Me.OP_Type_Circle, Me.OP_Type_Diamond, Me.OP_Type_Traingle, Me.OP_Type_Cross})
+        Me.OP_Type.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OP_Type_Square, Me.OP_Type_Circle, Me.OP_Type_Diamond, Me.OP_Type_Triangle, Me.OP_Type_Cross})
         Me.OP_Type.Name = "OP_Type"
         Me.OP_Type.Size = New System.Drawing.Size(110, 22)
         Me.OP_Type.Text = "Type"
@@ -818,11 +818,11 @@ Partial Class Form2_xplot2
         Me.OP_Type_Diamond.Size = New System.Drawing.Size(123, 22)
         Me.OP_Type_Diamond.Text = "Diamond"
         '
-        'OP_Type_Traingle
+        'OP_Type_Triangle
         '
-        Me.OP_Type_Traingle.Name = "OP_Type_Traingle"
-        Me.OP_Type_Traingle.Size = New System.Drawing.Size(123, 22)
-        Me.OP_Type_Traingle.Text = "Traingle"
+        Me.OP_Type_Triangle.Name = "OP_Type_Triangle"
+        Me.OP_Type_Triangle.Size = New System.Drawing.Size(123, 22)
+        Me.OP_Type_Triangle.Text = "Traingle"
         '
         'OP_Type_Cross
         '
@@ -865,7 +865,7 @@ Partial Class Form2_xplot2
         '
         'SP_Type
         '
-        Me.SP_Type.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SP_Type_Square, Me.SP_Type_Circle, Me.SP_Type_Diamond, Me.SP_Type_Traingle, Me.SP_Type_Cross})
+        Me.SP_Type.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SP_Type_Square, Me.SP_Type_Circle, Me.SP_Type_Diamond, Me.SP_Type_Triangle, Me.SP_Type_Cross})
         Me.SP_Type.Name = "SP_Type"
         Me.SP_Type.Size = New System.Drawing.Size(110, 22)
         Me.SP_Type.Text = "Type"
@@ -888,11 +888,11 @@ Partial Class Form2_xplot2
         Me.SP_Type_Diamond.Size = New System.Drawing.Size(123, 22)
         Me.SP_Type_Diamond.Text = "Diamond"
         '
-        'SP_Type_Traingle
+        'SP_Type_Triangle
         '
-        Me.SP_Type_Traingle.Name = "SP_Type_Traingle"
-        Me.SP_Type_Traingle.Size = New System.Drawing.Size(123, 22)
-        Me.SP_Type_Traingle.Text = "Traingle"
+        Me.SP_Type_Triangle.Name = "SP_Type_Triangle"
+        Me.SP_Type_Triangle.Size = New System.Drawing.Size(123, 22)
+        Me.SP_Type_Triangle.Text = "Traingle"
         '
         'SP_Type_Cross
         '

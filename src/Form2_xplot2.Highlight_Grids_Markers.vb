@@ -446,7 +446,7 @@ Partial Public Class Form2_xplot2
         Chart2.Series("Inside_Polygon").MarkerStyle = DataVisualization.Charting.MarkerStyle.Diamond
     End Sub
 
-    Private Sub SP_Type_Traingle_Click(sender As Object, e As EventArgs) Handles SP_Type_Traingle.Click
+    Private Sub SP_Type_Triangle_Click(sender As Object, e As EventArgs) Handles SP_Type_Triangle.Click
         Chart2.Series("Inside_Polygon").MarkerStyle = DataVisualization.Charting.MarkerStyle.Triangle
     End Sub
 
@@ -469,7 +469,7 @@ Partial Public Class Form2_xplot2
         Chart2.Series("Outside_Polygon").MarkerStyle = DataVisualization.Charting.MarkerStyle.Diamond
     End Sub
 
-    Private Sub OP_Type_Traingle_Click(sender As Object, e As EventArgs) Handles OP_Type_Traingle.Click
+    Private Sub OP_Type_Triangle_Click(sender As Object, e As EventArgs) Handles OP_Type_Triangle.Click
         Chart2.Series("Outside_Polygon").MarkerStyle = DataVisualization.Charting.MarkerStyle.Triangle
     End Sub
 

@@ -147,7 +147,7 @@ Partial Public Class Form2_xplot2
         Chart2.ChartAreas(0).CursorX.AutoScroll = False
         Chart2.ChartAreas(0).CursorY.AutoScroll = False
 
-        chart2_Drwan_polygon_first_click = True
+        chart2_Drawn_polygon_first_click = True
 
         btn_chart2_draw_polygon.Enabled = False
         btn_chart2_draw_polygon.BackColor = Color.Beige
@@ -158,12 +158,12 @@ Partial Public Class Form2_xplot2
         ' MouseClick fires after MouseDown, so for the first click MouseDown has already started
         ' the pixel list and this handler writes row 0 of the grid. Later clicks add rows in
         ' MouseDown instead.
-        If chart2_Drwan_polygon_first_click = True Then
+        If chart2_Drawn_polygon_first_click = True Then
             ' Pixel positions are converted with the current axis view, so stored values are data
             ' coordinates, not screen coordinates.
             chart2_Draw_polygon_first_pointlocation_x = Chart2.ChartAreas(0).AxisX.PixelPositionToValue(e.X)
             chart2_Draw_polygon_first_pointlocation_y = Chart2.ChartAreas(0).AxisY.PixelPositionToValue(e.Y)
-            chart2_Drwan_polygon_first_click = False
+            chart2_Drawn_polygon_first_click = False
             ' The binding is removed first because a data-bound DataGridView does not allow
             ' Rows.Clear.
             DGV_chart2_draw_polygon.DataSource = Nothing

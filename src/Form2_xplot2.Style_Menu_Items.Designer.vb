@@ -21,11 +21,11 @@ Partial Class Form2_xplot2
     Friend WithEvents SP_Type_Square As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SP_Type_Circle As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SP_Type_Diamond As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SP_Type_Traingle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SP_Type_Triangle As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OP_Type_Square As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OP_Type_Circle As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OP_Type_Diamond As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OP_Type_Traingle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OP_Type_Triangle As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OP_Type_Cross As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SP_Type_Cross As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AP_Type_Solid As System.Windows.Forms.ToolStripMenuItem

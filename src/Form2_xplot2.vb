@@ -36,7 +36,7 @@ Partial Class Form2_xplot2
     ''' <summary>
     ''' Starts as False until it is assigned.
     ''' </summary>
-    Private chart2_Drwan_polygon_first_click As Boolean
+    Private chart2_Drawn_polygon_first_click As Boolean
     ''' <summary>
     ''' Two-dimensional and declared without bounds, so it is Nothing until it is allocated with
     ''' both dimensions.

@@ -69,10 +69,10 @@ Public Class Input_Data_Operation
             MsgBox("Something Bad Happened.", MsgBoxStyle.Information)
         End Try
     End Sub
-    Private Sub DataGridView1_Column_Reset_local(coulumnlength As Integer)
-        Dim arr(coulumnlength) As String
+    Private Sub DataGridView1_Column_Reset_local(columnlength As Integer)
+        Dim arr(columnlength) As String
         Dim x_count As Integer
-        For x_count = 0 To coulumnlength
+        For x_count = 0 To columnlength
             arr(x_count) = Stacked_mean.DataGridView1.Columns(x_count).Name
         Next
         ' The grid is unbound before clearing, because Rows.Clear is not allowed on a grid bound
@@ -81,7 +81,7 @@ Public Class Input_Data_Operation
         Stacked_mean.DataGridView1.DataSource = Nothing
         Stacked_mean.DataGridView1.Rows.Clear()
         Stacked_mean.DataGridView1.Columns.Clear()
-        For x_count = 0 To coulumnlength
+        For x_count = 0 To columnlength
             Stacked_mean.DataGridView1.Columns.Add(arr(x_count), arr(x_count))
         Next
     End Sub

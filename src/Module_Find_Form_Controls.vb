@@ -6,7 +6,7 @@ Module Module_Find_Form_Controls
     ''' Appends to the caller's list without clearing it, so calling twice duplicates entries.
     ''' Matched controls are not searched further; only unmatched containers are descended into.
     ''' </summary>
-    Public Sub FindControls(cont As Control, EntityData_of_FormContols As List(Of ControlData))
+    Public Sub FindControls(cont As Control, EntityData_of_FormControls As List(Of ControlData))
 
 
         For Each c As Control In cont.Controls
@@ -16,7 +16,7 @@ Module Module_Find_Form_Controls
                 .ControlName = c.Name,
                 .ControlProperty = ("Text"),
                 .ActualControlData = (c.Text)}
-                EntityData_of_FormContols.Add(ent3)
+                EntityData_of_FormControls.Add(ent3)
             ElseIf TypeOf c Is ComboBox Then
                 Dim cboInput As ComboBox = c
                 If Not IsNothing(cboInput.SelectedIndex) Then
@@ -25,7 +25,7 @@ Module Module_Find_Form_Controls
                         .ControlName = c.Name,
                         .ControlProperty = ("SelectedIndex"),
                         .ActualControlData = (cboInput.SelectedIndex.ToString)}
-                    EntityData_of_FormContols.Add(ent3)
+                    EntityData_of_FormControls.Add(ent3)
                 End If
 
             ElseIf TypeOf c Is Label Then
@@ -35,7 +35,7 @@ Module Module_Find_Form_Controls
                    .ControlName = c.Name,
                    .ControlProperty = ("Text"),
                    .ActualControlData = (lblInput.Text)}
-                    EntityData_of_FormContols.Add(ent3)
+                    EntityData_of_FormControls.Add(ent3)
 
                 End If
             ElseIf TypeOf c Is CheckBox Then
@@ -45,7 +45,7 @@ Module Module_Find_Form_Controls
                 .ControlName = c.Name,
                 .ControlProperty = ("Enabled"),
                 .ActualControlData = (chkInput.Enabled)}
-                EntityData_of_FormContols.Add(ent3)
+                EntityData_of_FormControls.Add(ent3)
             ElseIf TypeOf c Is Button Then
                 Dim btnInput As Button = c
                 If Not IsNothing(btnInput.Enabled) Then
@@ -53,7 +53,7 @@ Module Module_Find_Form_Controls
                   .ControlName = c.Name,
                   .ControlProperty = ("Enabled"),
                   .ActualControlData = (btnInput.Enabled)}
-                    EntityData_of_FormContols.Add(ent3)
+                    EntityData_of_FormControls.Add(ent3)
 
                 End If
             ElseIf TypeOf c Is PictureBox Then
@@ -63,14 +63,14 @@ Module Module_Find_Form_Controls
                   .ControlName = c.Name,
                   .ControlProperty = ("Enabled"),
                   .ActualControlData = (btnInput.Enabled)}
-                    EntityData_of_FormContols.Add(ent3)
+                    EntityData_of_FormControls.Add(ent3)
 
                 End If
 
             ElseIf c.HasChildren Then
                 ' Reached only for controls that matched none of the types above, such as panels
                 ' or group boxes.
-                FindControls(c, EntityData_of_FormContols)
+                FindControls(c, EntityData_of_FormControls)
             End If
         Next
 
@@ -81,7 +81,7 @@ Module Module_Find_Form_Controls
     ''' Same walk as FindControls, but it records Enabled for text boxes, combo boxes and labels and
     ''' Visible for check boxes. Buttons and picture boxes are not recorded.
     ''' </summary>
-    Public Sub FindControls2(cont As Control, EntityData_of_FormContols2 As List(Of ControlData))
+    Public Sub FindControls2(cont As Control, EntityData_of_FormControls2 As List(Of ControlData))
 
         For Each c As Control In cont.Controls
 
@@ -90,7 +90,7 @@ Module Module_Find_Form_Controls
                 .ControlName = c.Name,
                 .ControlProperty = ("Enabled"),
                 .ActualControlData = (c.Enabled)}
-                EntityData_of_FormContols2.Add(ent3)
+                EntityData_of_FormControls2.Add(ent3)
 
             ElseIf TypeOf c Is ComboBox Then
                 Dim cboInput As ComboBox = c
@@ -98,7 +98,7 @@ Module Module_Find_Form_Controls
                 .ControlName = c.Name,
                 .ControlProperty = ("Enabled"),
                 .ActualControlData = (cboInput.Enabled)}
-                EntityData_of_FormContols2.Add(ent3)
+                EntityData_of_FormControls2.Add(ent3)
             ElseIf TypeOf c Is CheckBox Then
                 Dim chkInput As CheckBox = c
                 ' Visible reads False while any parent is hidden, so the stored value depends on
@@ -109,7 +109,7 @@ Module Module_Find_Form_Controls
                 .ControlName = c.Name,
                 .ControlProperty = ("Visible"),
                 .ActualControlData = (chkInput.Visible)}
-                    EntityData_of_FormContols2.Add(ent3)
+                    EntityData_of_FormControls2.Add(ent3)
                 End If
 
             ElseIf TypeOf c Is Label Then
@@ -119,11 +119,11 @@ Module Module_Find_Form_Controls
                   .ControlName = c.Name,
                   .ControlProperty = ("Enabled"),
                   .ActualControlData = (lblInput.Enabled)}
-                    EntityData_of_FormContols2.Add(ent3)
+                    EntityData_of_FormControls2.Add(ent3)
                 End If
 
             ElseIf c.HasChildren Then
-                FindControls2(c, EntityData_of_FormContols2)
+                FindControls2(c, EntityData_of_FormControls2)
             End If
         Next
 

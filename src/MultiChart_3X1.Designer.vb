@@ -57,7 +57,7 @@ Partial Class MultiChart_3X1
         Me.cb_select_curve3 = New System.Windows.Forms.ComboBox()
         Me.btn_plot_curves_to_chart = New System.Windows.Forms.Button()
         Me.C5_Panel = New System.Windows.Forms.Panel()
-        Me.btn_multi_chart_annotation_tranparent_back_colour = New System.Windows.Forms.Button()
+        Me.btn_multi_chart_annotation_transparent_back_colour = New System.Windows.Forms.Button()
         Me.btn_multi_chart_annotation_back_colour = New System.Windows.Forms.Button()
         Me.btn_multi_chart_annotation_fore_colour = New System.Windows.Forms.Button()
         Me.btn_multi_chart_annotation_font = New System.Windows.Forms.Button()
@@ -270,7 +270,7 @@ Partial Class MultiChart_3X1
         '
         'C5_Panel
         '
-        Me.C5_Panel.Controls.Add(Me.btn_multi_chart_annotation_tranparent_back_colour)
+        Me.C5_Panel.Controls.Add(Me.btn_multi_chart_annotation_transparent_back_colour)
         Me.C5_Panel.Controls.Add(Me.btn_multi_chart_annotation_back_colour)
         Me.C5_Panel.Controls.Add(Me.btn_multi_chart_annotation_fore_colour)
         Me.C5_Panel.Controls.Add(Me.btn_multi_chart_annotation_font)
@@ -282,21 +282,21 @@ Partial Class MultiChart_3X1
         Me.C5_Panel.Size = New System.Drawing.Size(262, 48)
         Me.C5_Panel.TabIndex = 8
         '
-        'btn_multi_chart_annotation_tranparent_back_colour
+        'btn_multi_chart_annotation_transparent_back_colour
         '
-        Me.btn_multi_chart_annotation_tranparent_back_colour.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.btn_multi_chart_annotation_tranparent_back_colour.FlatAppearance.BorderColor = System.Drawing.SystemColors.MenuHighlight
-        Me.btn_multi_chart_annotation_tranparent_back_colour.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DeepSkyBlue
-        Me.btn_multi_chart_annotation_tranparent_back_colour.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btn_multi_chart_annotation_tranparent_back_colour.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn_multi_chart_annotation_tranparent_back_colour.ForeColor = System.Drawing.Color.Black
-        Me.btn_multi_chart_annotation_tranparent_back_colour.Location = New System.Drawing.Point(182, 25)
-        Me.btn_multi_chart_annotation_tranparent_back_colour.Name = "btn_multi_chart_annotation_tranparent_back_colour"
-        Me.btn_multi_chart_annotation_tranparent_back_colour.Size = New System.Drawing.Size(32, 22)
-        Me.btn_multi_chart_annotation_tranparent_back_colour.TabIndex = 72
-        Me.btn_multi_chart_annotation_tranparent_back_colour.Text = "T"
-        Me.btn_multi_chart_annotation_tranparent_back_colour.TextAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.btn_multi_chart_annotation_tranparent_back_colour.UseVisualStyleBackColor = True
+        Me.btn_multi_chart_annotation_transparent_back_colour.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.btn_multi_chart_annotation_transparent_back_colour.FlatAppearance.BorderColor = System.Drawing.SystemColors.MenuHighlight
+        Me.btn_multi_chart_annotation_transparent_back_colour.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DeepSkyBlue
+        Me.btn_multi_chart_annotation_transparent_back_colour.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btn_multi_chart_annotation_transparent_back_colour.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_multi_chart_annotation_transparent_back_colour.ForeColor = System.Drawing.Color.Black
+        Me.btn_multi_chart_annotation_transparent_back_colour.Location = New System.Drawing.Point(182, 25)
+        Me.btn_multi_chart_annotation_transparent_back_colour.Name = "btn_multi_chart_annotation_transparent_back_colour"
+        Me.btn_multi_chart_annotation_transparent_back_colour.Size = New System.Drawing.Size(32, 22)
+        Me.btn_multi_chart_annotation_transparent_back_colour.TabIndex = 72
+        Me.btn_multi_chart_annotation_transparent_back_colour.Text = "T"
+        Me.btn_multi_chart_annotation_transparent_back_colour.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.btn_multi_chart_annotation_transparent_back_colour.UseVisualStyleBackColor = True
         '
         'btn_multi_chart_annotation_back_colour
         '
@@ -740,6 +740,6 @@ Partial Class MultiChart_3X1
     Friend WithEvents btn_multi_chart_annotation_font As Button
     Friend WithEvents CMS_Multichart As ContextMenuStrip
     Friend WithEvents RefreshToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents btn_multi_chart_annotation_tranparent_back_colour As Button
+    Friend WithEvents btn_multi_chart_annotation_transparent_back_colour As Button
     Friend WithEvents cb_select_chart As ComboBox
 End Class

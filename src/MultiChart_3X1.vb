@@ -20,7 +20,7 @@ Public Class MultiChart_3X1
     ''' <summary>
     ''' The font the annotation font dialog opens with.
     ''' </summary>
-    Dim MutliChart_my_font As System.Drawing.Font
+    Dim MultiChart_my_font As System.Drawing.Font
     ''' <summary>
     ''' Fills the curve combos, copies axes and colours from the main ratio chart, then selects the
     ''' top chart.
@@ -52,7 +52,7 @@ Public Class MultiChart_3X1
         cb_select_chart.SelectedIndex = 0
         chart_no = cb_select_chart.SelectedIndex
         ' Starts the font dialog from the main window's font.
-        MutliChart_my_font = Stacked_mean.my_font
+        MultiChart_my_font = Stacked_mean.my_font
     End Sub
 
     ''' <summary>
@@ -517,45 +517,45 @@ Public Class MultiChart_3X1
         chart_no = cb_select_chart.SelectedIndex
         Select Case chart_no
             Case 0
-                Dim new_annotaion As New System.Windows.Forms.DataVisualization.Charting.RectangleAnnotation
-                new_annotaion.Text = "[Double click to write]"
-                new_annotaion.BackColor = Color.FromArgb(0, 128, 255)
+                Dim new_annotation As New System.Windows.Forms.DataVisualization.Charting.RectangleAnnotation
+                new_annotation.Text = "[Double click to write]"
+                new_annotation.BackColor = Color.FromArgb(0, 128, 255)
                 ' No axes are set on this annotation, so its anchor is in chart-relative percent:
                 ' 30,25 places it 30% across and 25% down, whatever the data range.
-                new_annotaion.AnchorX = 30
-                new_annotaion.AnchorY = 25
-                new_annotaion.AllowMoving = True
-                new_annotaion.AllowAnchorMoving = True
-                new_annotaion.AllowSelecting = True
+                new_annotation.AnchorX = 30
+                new_annotation.AnchorY = 25
+                new_annotation.AllowMoving = True
+                new_annotation.AllowAnchorMoving = True
+                new_annotation.AllowSelecting = True
                 ' Text editing is enabled to match the placeholder text; the user double-clicks
                 ' the note to type.
-                new_annotaion.AllowTextEditing = True
-                new_annotaion.ForeColor = Color.White
-                Multi_Chart_R1C1.Annotations.Add(new_annotaion)
+                new_annotation.AllowTextEditing = True
+                new_annotation.ForeColor = Color.White
+                Multi_Chart_R1C1.Annotations.Add(new_annotation)
             Case 1
-                Dim new_annotaion As New System.Windows.Forms.DataVisualization.Charting.RectangleAnnotation
-                new_annotaion.Text = "[Double click to write]"
-                new_annotaion.BackColor = Color.FromArgb(0, 128, 255)
-                new_annotaion.AnchorX = 30
-                new_annotaion.AnchorY = 25
-                new_annotaion.AllowMoving = True
-                new_annotaion.AllowAnchorMoving = True
-                new_annotaion.AllowSelecting = True
-                new_annotaion.AllowTextEditing = True
-                new_annotaion.ForeColor = Color.White
-                Multi_Chart_R2C1.Annotations.Add(new_annotaion)
+                Dim new_annotation As New System.Windows.Forms.DataVisualization.Charting.RectangleAnnotation
+                new_annotation.Text = "[Double click to write]"
+                new_annotation.BackColor = Color.FromArgb(0, 128, 255)
+                new_annotation.AnchorX = 30
+                new_annotation.AnchorY = 25
+                new_annotation.AllowMoving = True
+                new_annotation.AllowAnchorMoving = True
+                new_annotation.AllowSelecting = True
+                new_annotation.AllowTextEditing = True
+                new_annotation.ForeColor = Color.White
+                Multi_Chart_R2C1.Annotations.Add(new_annotation)
             Case 2
-                Dim new_annotaion As New System.Windows.Forms.DataVisualization.Charting.RectangleAnnotation
-                new_annotaion.Text = "[Double click to write]"
-                new_annotaion.BackColor = Color.FromArgb(0, 128, 255)
-                new_annotaion.AnchorX = 30
-                new_annotaion.AnchorY = 25
-                new_annotaion.AllowMoving = True
-                new_annotaion.AllowAnchorMoving = True
-                new_annotaion.AllowSelecting = True
-                new_annotaion.AllowTextEditing = True
-                new_annotaion.ForeColor = Color.White
-                Multi_Chart_R3C1.Annotations.Add(new_annotaion)
+                Dim new_annotation As New System.Windows.Forms.DataVisualization.Charting.RectangleAnnotation
+                new_annotation.Text = "[Double click to write]"
+                new_annotation.BackColor = Color.FromArgb(0, 128, 255)
+                new_annotation.AnchorX = 30
+                new_annotation.AnchorY = 25
+                new_annotation.AllowMoving = True
+                new_annotation.AllowAnchorMoving = True
+                new_annotation.AllowSelecting = True
+                new_annotation.AllowTextEditing = True
+                new_annotation.ForeColor = Color.White
+                Multi_Chart_R3C1.Annotations.Add(new_annotation)
         End Select
     End Sub
 
@@ -594,61 +594,61 @@ Public Class MultiChart_3X1
         Dim fd As New System.Windows.Forms.FontDialog
         ' The dialog opens with the last chosen font. That font is shared by all three charts and
         ' starts as the main window's font.
-        fd.Font = MutliChart_my_font
+        fd.Font = MultiChart_my_font
         Select Case chart_no
             Case 0
                 Dim _anno_count As Integer = Multi_Chart_R1C1.Annotations.Count
                 If fd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    Dim chack_selected_state As Boolean = False
+                    Dim check_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
                         If Multi_Chart_R1C1.Annotations(i).IsSelected Then
                             Multi_Chart_R1C1.Annotations(i).Font = fd.Font
-                            chack_selected_state = True
+                            check_selected_state = True
                         End If
                     Next
                     ' If no note is selected, the font goes to every note on this chart. With no
                     ' notes at all, nothing changes, but the font is still remembered below.
-                    If chack_selected_state = False Then
+                    If check_selected_state = False Then
                         For i = 0 To _anno_count - 1
                             Multi_Chart_R1C1.Annotations(i).Font = fd.Font
                         Next
                     End If
                     ' Remembered only when the user presses OK.
-                    MutliChart_my_font = fd.Font
+                    MultiChart_my_font = fd.Font
                 End If
             Case 1
                 Dim _anno_count As Integer = Multi_Chart_R2C1.Annotations.Count
                 If fd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    Dim chack_selected_state As Boolean = False
+                    Dim check_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
                         If Multi_Chart_R2C1.Annotations(i).IsSelected Then
                             Multi_Chart_R2C1.Annotations(i).Font = fd.Font
-                            chack_selected_state = True
+                            check_selected_state = True
                         End If
                     Next
-                    If chack_selected_state = False Then
+                    If check_selected_state = False Then
                         For i = 0 To _anno_count - 1
                             Multi_Chart_R2C1.Annotations(i).Font = fd.Font
                         Next
                     End If
-                    MutliChart_my_font = fd.Font
+                    MultiChart_my_font = fd.Font
                 End If
             Case 2
                 Dim _anno_count As Integer = Multi_Chart_R3C1.Annotations.Count
                 If fd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    Dim chack_selected_state As Boolean = False
+                    Dim check_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
                         If Multi_Chart_R3C1.Annotations(i).IsSelected Then
                             Multi_Chart_R3C1.Annotations(i).Font = fd.Font
-                            chack_selected_state = True
+                            check_selected_state = True
                         End If
                     Next
-                    If chack_selected_state = False Then
+                    If check_selected_state = False Then
                         For i = 0 To _anno_count - 1
                             Multi_Chart_R3C1.Annotations(i).Font = fd.Font
                         Next
                     End If
-                    MutliChart_my_font = fd.Font
+                    MultiChart_my_font = fd.Font
                 End If
         End Select
     End Sub
@@ -669,16 +669,16 @@ Public Class MultiChart_3X1
             Case 0
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R1C1.Annotations.Count
-                    Dim chack_selected_state As Boolean = False
+                    Dim check_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
                         If Multi_Chart_R1C1.Annotations(i).IsSelected Then
                             Multi_Chart_R1C1.Annotations(i).ForeColor = cd.Color
-                            chack_selected_state = True
+                            check_selected_state = True
                         End If
                     Next
                     ' Same rule as for fonts: recolour only the selected notes, or all notes on
                     ' the chart if none is selected.
-                    If chack_selected_state = False Then
+                    If check_selected_state = False Then
                         For i = 0 To _anno_count - 1
                             Multi_Chart_R1C1.Annotations(i).ForeColor = cd.Color
                         Next
@@ -687,14 +687,14 @@ Public Class MultiChart_3X1
             Case 1
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R2C1.Annotations.Count
-                    Dim chack_selected_state As Boolean = False
+                    Dim check_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
                         If Multi_Chart_R2C1.Annotations(i).IsSelected Then
                             Multi_Chart_R2C1.Annotations(i).ForeColor = cd.Color
-                            chack_selected_state = True
+                            check_selected_state = True
                         End If
                     Next
-                    If chack_selected_state = False Then
+                    If check_selected_state = False Then
                         For i = 0 To _anno_count - 1
                             Multi_Chart_R2C1.Annotations(i).ForeColor = cd.Color
                         Next
@@ -703,14 +703,14 @@ Public Class MultiChart_3X1
             Case 2
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R3C1.Annotations.Count
-                    Dim chack_selected_state As Boolean = False
+                    Dim check_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
                         If Multi_Chart_R3C1.Annotations(i).IsSelected Then
                             Multi_Chart_R3C1.Annotations(i).ForeColor = cd.Color
-                            chack_selected_state = True
+                            check_selected_state = True
                         End If
                     Next
-                    If chack_selected_state = False Then
+                    If check_selected_state = False Then
                         For i = 0 To _anno_count - 1
                             Multi_Chart_R3C1.Annotations(i).ForeColor = cd.Color
                         Next
@@ -733,14 +733,14 @@ Public Class MultiChart_3X1
             Case 0
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R1C1.Annotations.Count
-                    Dim chack_selected_state As Boolean = False
+                    Dim check_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
                         If Multi_Chart_R1C1.Annotations(i).IsSelected Then
                             Multi_Chart_R1C1.Annotations(i).BackColor = cd.Color
-                            chack_selected_state = True
+                            check_selected_state = True
                         End If
                     Next
-                    If chack_selected_state = False Then
+                    If check_selected_state = False Then
                         For i = 0 To _anno_count - 1
                             Multi_Chart_R1C1.Annotations(i).BackColor = cd.Color
                         Next
@@ -749,14 +749,14 @@ Public Class MultiChart_3X1
             Case 1
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R2C1.Annotations.Count
-                    Dim chack_selected_state As Boolean = False
+                    Dim check_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
                         If Multi_Chart_R2C1.Annotations(i).IsSelected Then
                             Multi_Chart_R2C1.Annotations(i).BackColor = cd.Color
-                            chack_selected_state = True
+                            check_selected_state = True
                         End If
                     Next
-                    If chack_selected_state = False Then
+                    If check_selected_state = False Then
                         For i = 0 To _anno_count - 1
                             Multi_Chart_R2C1.Annotations(i).BackColor = cd.Color
                         Next
@@ -765,14 +765,14 @@ Public Class MultiChart_3X1
             Case 2
                 If cd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim _anno_count As Integer = Multi_Chart_R3C1.Annotations.Count
-                    Dim chack_selected_state As Boolean = False
+                    Dim check_selected_state As Boolean = False
                     For i = 0 To _anno_count - 1
                         If Multi_Chart_R3C1.Annotations(i).IsSelected Then
                             Multi_Chart_R3C1.Annotations(i).BackColor = cd.Color
-                            chack_selected_state = True
+                            check_selected_state = True
                         End If
                     Next
-                    If chack_selected_state = False Then
+                    If check_selected_state = False Then
                         For i = 0 To _anno_count - 1
                             Multi_Chart_R3C1.Annotations(i).BackColor = cd.Color
                         Next
@@ -785,48 +785,48 @@ Public Class MultiChart_3X1
     ''' Makes the note background transparent without a dialog, using the same rule: selected notes
     ''' only, or all notes if none is selected.
     ''' </summary>
-    Private Sub btn_multi_chart_annotation_tranparent_back_colour_Click(sender As Object, e As EventArgs) Handles btn_multi_chart_annotation_tranparent_back_colour.Click
+    Private Sub btn_multi_chart_annotation_transparent_back_colour_Click(sender As Object, e As EventArgs) Handles btn_multi_chart_annotation_transparent_back_colour.Click
         chart_no = cb_select_chart.SelectedIndex
         Dim i As Integer = 0
         Select Case chart_no
             Case 0
                 Dim _anno_count As Integer = Multi_Chart_R1C1.Annotations.Count
-                Dim chack_selected_state As Boolean = False
+                Dim check_selected_state As Boolean = False
                 For i = 0 To _anno_count - 1
                     If Multi_Chart_R1C1.Annotations(i).IsSelected Then
                         Multi_Chart_R1C1.Annotations(i).BackColor = Color.Transparent
-                        chack_selected_state = True
+                        check_selected_state = True
                     End If
                 Next
-                If chack_selected_state = False Then
+                If check_selected_state = False Then
                     For i = 0 To _anno_count - 1
                         Multi_Chart_R1C1.Annotations(i).BackColor = Color.Transparent
                     Next
                 End If
             Case 1
                 Dim _anno_count As Integer = Multi_Chart_R2C1.Annotations.Count
-                Dim chack_selected_state As Boolean = False
+                Dim check_selected_state As Boolean = False
                 For i = 0 To _anno_count - 1
                     If Multi_Chart_R2C1.Annotations(i).IsSelected Then
                         Multi_Chart_R2C1.Annotations(i).BackColor = Color.Transparent
-                        chack_selected_state = True
+                        check_selected_state = True
                     End If
                 Next
-                If chack_selected_state = False Then
+                If check_selected_state = False Then
                     For i = 0 To _anno_count - 1
                         Multi_Chart_R2C1.Annotations(i).BackColor = Color.Transparent
                     Next
                 End If
             Case 2
                 Dim _anno_count As Integer = Multi_Chart_R3C1.Annotations.Count
-                Dim chack_selected_state As Boolean = False
+                Dim check_selected_state As Boolean = False
                 For i = 0 To _anno_count - 1
                     If Multi_Chart_R3C1.Annotations(i).IsSelected Then
                         Multi_Chart_R3C1.Annotations(i).BackColor = Color.Transparent
-                        chack_selected_state = True
+                        check_selected_state = True
                     End If
                 Next
-                If chack_selected_state = False Then
+                If check_selected_state = False Then
                     For i = 0 To _anno_count - 1
                         Multi_Chart_R3C1.Annotations(i).BackColor = Color.Transparent
                     Next

@@ -100,7 +100,7 @@ Public Class MultiChartTests
                    Assert.Equal(1, notes.Count)
                    Assert.False(notes(0).IsSelected)
                    Ui.Forms.MultiChart_3X1.btn_multi_chart_add_annotation.PerformClick()
-                   Ui.Forms.MultiChart_3X1.btn_multi_chart_annotation_tranparent_back_colour.PerformClick()
+                   Ui.Forms.MultiChart_3X1.btn_multi_chart_annotation_transparent_back_colour.PerformClick()
                    Assert.All(notes, Sub(a) Assert.Equal(Color.Transparent, a.BackColor))
                    Ui.Forms.MultiChart_3X1.btn_multi_chart_delete_annotation.PerformClick()
                    Assert.Equal(0, notes.Count)

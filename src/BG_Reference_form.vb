@@ -51,7 +51,7 @@ Public Class BG_Reference_form
     End Sub
 
     Private Sub TSMI_load_BG_file_Click(sender As Object, e As EventArgs) Handles TSMI_load_BG_file.Click
-        Dim file_content As String
+        Dim file_path As String
         Dim openfile_dialog As New OpenFileDialog()
         With openfile_dialog
             .FileName = ""
@@ -65,12 +65,12 @@ Public Class BG_Reference_form
         If openfile_dialog.ShowDialog() = DialogResult.OK Then
             Try
                 'Open and read the selected file. 
-                file_content = openfile_dialog.FileName()
+                file_path = openfile_dialog.FileName()
                 Dim strFile As String
 
                 ' This is the last data row index, not a count; e.g. 11 lines with a header gives
                 ' 9, for rows 0 to 9.
-                Dim fileNumberOfLines As Integer = IO.File.ReadAllLines(file_content).Length - 1
+                Dim fileNumberOfLines As Integer = IO.File.ReadAllLines(file_path).Length - 1
                 If openfile_dialog.FilterIndex = 1 Then
                     fileNumberOfLines -= 1
                 End If
@@ -85,20 +85,20 @@ Public Class BG_Reference_form
                 Dim myCharacters As String() = New String() {",", " ", separator}
 
                 Dim ip As Integer = 0 'ip is myArray initial position
-                Dim back_slashes_count = 0
+                Dim lines_read = 0
 
                 Dim x_values As String
                 Dim y1_values As String
                 Dim y2_values As String
 
-                For Each strRow As String In IO.File.ReadAllLines(file_content)
+                For Each strRow As String In IO.File.ReadAllLines(file_path)
                     strFile = strRow
                     ' Every line, the header included, is split before the check, so each needs at
                     ' least three fields or the load fails.
                     x_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(0)
                     y1_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(1)
                     y2_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(2)
-                    If openfile_dialog.FilterIndex = 1 And back_slashes_count > 0 Then
+                    If openfile_dialog.FilterIndex = 1 And lines_read > 0 Then
                         myArray(ip, 0) = Double.Parse(x_values)
                         myArray(ip, 1) = Double.Parse(y1_values)
                         myArray(ip, 2) = Double.Parse(y2_values)
@@ -112,7 +112,7 @@ Public Class BG_Reference_form
                         ip += 1
                     End If
 
-                    back_slashes_count += 1
+                    lines_read += 1
                 Next
 
                 ' The old curves are cleared only after the whole file has parsed, so a failed

@@ -7,8 +7,8 @@ Partial Class Form2_xplot2
     Friend WithEvents LeftToolStripPanel As System.Windows.Forms.ToolStripPanel
     Friend WithEvents ContentPanel As System.Windows.Forms.ToolStripContentPanel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents Refplot_unzoom_btn As System.Windows.Forms.Button
-    Friend WithEvents Refplot_zoom_btn As System.Windows.Forms.Button
+    Friend WithEvents Xplot_unzoom_btn As System.Windows.Forms.Button
+    Friend WithEvents Xplot_zoom_btn As System.Windows.Forms.Button
     Friend WithEvents Chart2 As System.Windows.Forms.DataVisualization.Charting.Chart
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents chart2_ToolStripStatus_X As System.Windows.Forms.ToolStripStatusLabel

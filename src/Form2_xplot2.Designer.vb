@@ -25,8 +25,8 @@ Partial Class Form2_xplot2
         Me.btn_xplot_show_hide_data_panel = New System.Windows.Forms.Button()
         Me.btn_highlight_on_main_chart1 = New System.Windows.Forms.Button()
         Me.btn_show_prospect_polygon = New System.Windows.Forms.Button()
-        Me.Refplot_unzoom_btn = New System.Windows.Forms.Button()
-        Me.Refplot_zoom_btn = New System.Windows.Forms.Button()
+        Me.Xplot_unzoom_btn = New System.Windows.Forms.Button()
+        Me.Xplot_zoom_btn = New System.Windows.Forms.Button()
         Me.btn_chart2_add_title = New System.Windows.Forms.Button()
         Me.btn_chart_title_add_ok = New System.Windows.Forms.Button()
         Me.btn_chart2_draw_polygon = New System.Windows.Forms.Button()
@@ -173,8 +173,8 @@ Partial Class Form2_xplot2
         Me.Panel1.Controls.Add(Me.btn_xplot_show_hide_data_panel)
         Me.Panel1.Controls.Add(Me.btn_highlight_on_main_chart1)
         Me.Panel1.Controls.Add(Me.btn_show_prospect_polygon)
-        Me.Panel1.Controls.Add(Me.Refplot_unzoom_btn)
-        Me.Panel1.Controls.Add(Me.Refplot_zoom_btn)
+        Me.Panel1.Controls.Add(Me.Xplot_unzoom_btn)
+        Me.Panel1.Controls.Add(Me.Xplot_zoom_btn)
         Me.Panel1.Controls.Add(Me.btn_chart2_add_title)
         Me.Panel1.Controls.Add(Me.btn_chart_title_add_ok)
         Me.Panel1.Controls.Add(Me.btn_chart2_draw_polygon)
@@ -236,37 +236,37 @@ Partial Class Form2_xplot2
         Me.btn_show_prospect_polygon.Text = "Show Added Polygon"
         Me.btn_show_prospect_polygon.UseVisualStyleBackColor = False
         '
-        'Refplot_unzoom_btn
+        'Xplot_unzoom_btn
         '
-        Me.Refplot_unzoom_btn.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Refplot_unzoom_btn.BackColor = System.Drawing.Color.Black
-        Me.Refplot_unzoom_btn.FlatAppearance.BorderColor = System.Drawing.Color.WhiteSmoke
-        Me.Refplot_unzoom_btn.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DeepSkyBlue
-        Me.Refplot_unzoom_btn.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Refplot_unzoom_btn.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Refplot_unzoom_btn.ForeColor = System.Drawing.Color.White
-        Me.Refplot_unzoom_btn.Location = New System.Drawing.Point(651, 2)
-        Me.Refplot_unzoom_btn.Name = "Refplot_unzoom_btn"
-        Me.Refplot_unzoom_btn.Size = New System.Drawing.Size(108, 31)
-        Me.Refplot_unzoom_btn.TabIndex = 10
-        Me.Refplot_unzoom_btn.Text = "Unzoom"
-        Me.Refplot_unzoom_btn.UseVisualStyleBackColor = False
+        Me.Xplot_unzoom_btn.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Xplot_unzoom_btn.BackColor = System.Drawing.Color.Black
+        Me.Xplot_unzoom_btn.FlatAppearance.BorderColor = System.Drawing.Color.WhiteSmoke
+        Me.Xplot_unzoom_btn.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DeepSkyBlue
+        Me.Xplot_unzoom_btn.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Xplot_unzoom_btn.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Xplot_unzoom_btn.ForeColor = System.Drawing.Color.White
+        Me.Xplot_unzoom_btn.Location = New System.Drawing.Point(651, 2)
+        Me.Xplot_unzoom_btn.Name = "Xplot_unzoom_btn"
+        Me.Xplot_unzoom_btn.Size = New System.Drawing.Size(108, 31)
+        Me.Xplot_unzoom_btn.TabIndex = 10
+        Me.Xplot_unzoom_btn.Text = "Unzoom"
+        Me.Xplot_unzoom_btn.UseVisualStyleBackColor = False
         '
-        'Refplot_zoom_btn
+        'Xplot_zoom_btn
         '
-        Me.Refplot_zoom_btn.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Refplot_zoom_btn.BackColor = System.Drawing.Color.Black
-        Me.Refplot_zoom_btn.FlatAppearance.BorderColor = System.Drawing.Color.WhiteSmoke
-        Me.Refplot_zoom_btn.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DeepSkyBlue
-        Me.Refplot_zoom_btn.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Refplot_zoom_btn.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Refplot_zoom_btn.ForeColor = System.Drawing.Color.White
-        Me.Refplot_zoom_btn.Location = New System.Drawing.Point(540, 2)
-        Me.Refplot_zoom_btn.Name = "Refplot_zoom_btn"
-        Me.Refplot_zoom_btn.Size = New System.Drawing.Size(108, 31)
-        Me.Refplot_zoom_btn.TabIndex = 9
-        Me.Refplot_zoom_btn.Text = "Zoom"
-        Me.Refplot_zoom_btn.UseVisualStyleBackColor = False
+        Me.Xplot_zoom_btn.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Xplot_zoom_btn.BackColor = System.Drawing.Color.Black
+        Me.Xplot_zoom_btn.FlatAppearance.BorderColor = System.Drawing.Color.WhiteSmoke
+        Me.Xplot_zoom_btn.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DeepSkyBlue
+        Me.Xplot_zoom_btn.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Xplot_zoom_btn.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Xplot_zoom_btn.ForeColor = System.Drawing.Color.White
+        Me.Xplot_zoom_btn.Location = New System.Drawing.Point(540, 2)
+        Me.Xplot_zoom_btn.Name = "Xplot_zoom_btn"
+        Me.Xplot_zoom_btn.Size = New System.Drawing.Size(108, 31)
+        Me.Xplot_zoom_btn.TabIndex = 9
+        Me.Xplot_zoom_btn.Text = "Zoom"
+        Me.Xplot_zoom_btn.UseVisualStyleBackColor = False
         '
         'btn_chart2_add_title
         '

@@ -8,7 +8,7 @@ Partial Public Class Form2_xplot2
 
     '#################################################################################
 
-    Private Sub Refplot_zoom_btn_Click(sender As Object, e As EventArgs) Handles Refplot_zoom_btn.Click
+    Private Sub Xplot_zoom_btn_Click(sender As Object, e As EventArgs) Handles Xplot_zoom_btn.Click
         ' Errors are swallowed, so a missing chart area leaves the view unchanged instead of
         ' raising.
         Try
@@ -25,7 +25,7 @@ Partial Public Class Form2_xplot2
         End Try
     End Sub
 
-    Private Sub Refplot_unzoom_btn_Click(sender As Object, e As EventArgs) Handles Refplot_unzoom_btn.Click
+    Private Sub Xplot_unzoom_btn_Click(sender As Object, e As EventArgs) Handles Xplot_unzoom_btn.Click
         Try
             ' The zoom is reset before zooming is disabled, so the full range shows again.
             Chart2.ChartAreas(0).AxisX.ScaleView.ZoomReset()
@@ -103,22 +103,22 @@ Partial Public Class Form2_xplot2
             ' RowCount - 2 is the index of the last row read, so the grid's final row is skipped.
             ' With 5 rows, indices 0 to 3 give arrays of 4 points.
             Dim number_of_prospect_polygon_points As Integer = Stacked_mean.DGV_Add_Prospect_Polygon.RowCount - 2
-            Dim i22 As Integer
+            Dim i As Integer
 
             Dim prospect_polygon_point_x(number_of_prospect_polygon_points) As Double
             Dim prospect_polygon_point_y(number_of_prospect_polygon_points) As Double
 
             Dim prospect_polygon_area As Double
 
-            For i22 = 0 To number_of_prospect_polygon_points
+            For i = 0 To number_of_prospect_polygon_points
                 ' Values are parsed with the current culture. A blank or non-numeric cell throws,
                 ' and this method has no handler.
-                prospect_polygon_point_x(i22) = Double.Parse(Stacked_mean.DGV_Add_Prospect_Polygon(0, i22).Value)
-                prospect_polygon_point_y(i22) = Double.Parse(Stacked_mean.DGV_Add_Prospect_Polygon(1, i22).Value)
+                prospect_polygon_point_x(i) = Double.Parse(Stacked_mean.DGV_Add_Prospect_Polygon(0, i).Value)
+                prospect_polygon_point_y(i) = Double.Parse(Stacked_mean.DGV_Add_Prospect_Polygon(1, i).Value)
 
                 ' Points are appended without clearing first. The hide branch clears the series,
                 ' which keeps repeated show clicks from stacking points.
-                Chart2.Series("Prospect_Polygon").Points.AddXY(prospect_polygon_point_x(i22), prospect_polygon_point_y(i22))
+                Chart2.Series("Prospect_Polygon").Points.AddXY(prospect_polygon_point_x(i), prospect_polygon_point_y(i))
             Next
 
             ' The count passed is one less than the last index read. With 4 points that is 2.

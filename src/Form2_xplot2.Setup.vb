@@ -124,7 +124,7 @@ Partial Public Class Form2_xplot2
 
         ' The font is taken from the main screen at load, and later changes there are not picked
         ' up.
-        xplot_font = Stacked_Mean.my_font
+        xplot_font = Stacked_mean.my_font
 
     End Sub
 
@@ -172,11 +172,11 @@ Partial Public Class Form2_xplot2
 
         ' Grid style and colour follow the main chart, but the grids stay disabled (see
         ' chart2_setting_on_formload) until enabled elsewhere.
-        Chart2.ChartAreas(0).AxisX.MajorGrid.LineDashStyle = Stacked_Mean.Chart1.ChartAreas(0).AxisX.MajorGrid.LineDashStyle
-        Chart2.ChartAreas(0).AxisY.MajorGrid.LineDashStyle = Stacked_Mean.Chart1.ChartAreas(0).AxisY.MajorGrid.LineDashStyle
+        Chart2.ChartAreas(0).AxisX.MajorGrid.LineDashStyle = Stacked_mean.Chart1.ChartAreas(0).AxisX.MajorGrid.LineDashStyle
+        Chart2.ChartAreas(0).AxisY.MajorGrid.LineDashStyle = Stacked_mean.Chart1.ChartAreas(0).AxisY.MajorGrid.LineDashStyle
 
-        Chart2.ChartAreas(0).AxisX.MajorGrid.LineColor = Stacked_Mean.Chart1.ChartAreas(0).AxisX.MajorGrid.LineColor
-        Chart2.ChartAreas(0).AxisY.MajorGrid.LineColor = Stacked_Mean.Chart1.ChartAreas(0).AxisY.MajorGrid.LineColor
+        Chart2.ChartAreas(0).AxisX.MajorGrid.LineColor = Stacked_mean.Chart1.ChartAreas(0).AxisX.MajorGrid.LineColor
+        Chart2.ChartAreas(0).AxisY.MajorGrid.LineColor = Stacked_mean.Chart1.ChartAreas(0).AxisY.MajorGrid.LineColor
     End Sub
 
     ''' <summary>
@@ -232,8 +232,8 @@ Partial Public Class Form2_xplot2
             btn_highlight_on_main_chart1.BackColor = Color.Black
             btn_chart2_draw_polygon.BackColor = Color.Black
             btn_chart2_clear_polygon.BackColor = Color.Black
-            Refplot_zoom_btn.BackColor = Color.Black
-            Refplot_unzoom_btn.BackColor = Color.Black
+            Xplot_zoom_btn.BackColor = Color.Black
+            Xplot_unzoom_btn.BackColor = Color.Black
             btn_xplot_show_hide_data_panel.BackColor = Color.Black
 
 
@@ -242,8 +242,8 @@ Partial Public Class Form2_xplot2
             btn_highlight_on_main_chart1.ForeColor = Color.White
             btn_chart2_draw_polygon.ForeColor = Color.White
             btn_chart2_clear_polygon.ForeColor = Color.White
-            Refplot_zoom_btn.ForeColor = Color.White
-            Refplot_unzoom_btn.ForeColor = Color.White
+            Xplot_zoom_btn.ForeColor = Color.White
+            Xplot_unzoom_btn.ForeColor = Color.White
             btn_xplot_show_hide_data_panel.ForeColor = Color.White
 
             btn_chart2_add_title.FlatAppearance.BorderColor = Color.WhiteSmoke
@@ -251,8 +251,8 @@ Partial Public Class Form2_xplot2
             btn_highlight_on_main_chart1.FlatAppearance.BorderColor = Color.WhiteSmoke
             btn_chart2_draw_polygon.FlatAppearance.BorderColor = Color.WhiteSmoke
             btn_chart2_clear_polygon.FlatAppearance.BorderColor = Color.WhiteSmoke
-            Refplot_zoom_btn.FlatAppearance.BorderColor = Color.WhiteSmoke
-            Refplot_unzoom_btn.FlatAppearance.BorderColor = Color.WhiteSmoke
+            Xplot_zoom_btn.FlatAppearance.BorderColor = Color.WhiteSmoke
+            Xplot_unzoom_btn.FlatAppearance.BorderColor = Color.WhiteSmoke
             btn_xplot_show_hide_data_panel.FlatAppearance.BorderColor = Color.WhiteSmoke
 
 
@@ -295,8 +295,8 @@ Partial Public Class Form2_xplot2
             btn_highlight_on_main_chart1.ForeColor = Color.Black
             btn_chart2_draw_polygon.ForeColor = Color.Black
             btn_chart2_clear_polygon.ForeColor = Color.Black
-            Refplot_zoom_btn.ForeColor = Color.Black
-            Refplot_unzoom_btn.ForeColor = Color.Black
+            Xplot_zoom_btn.ForeColor = Color.Black
+            Xplot_unzoom_btn.ForeColor = Color.Black
             btn_xplot_show_hide_data_panel.ForeColor = Color.Black
 
             btn_chart2_add_title.FlatAppearance.BorderColor = Color.Black
@@ -304,8 +304,8 @@ Partial Public Class Form2_xplot2
             btn_highlight_on_main_chart1.FlatAppearance.BorderColor = Color.Black
             btn_chart2_draw_polygon.FlatAppearance.BorderColor = Color.Black
             btn_chart2_clear_polygon.FlatAppearance.BorderColor = Color.Black
-            Refplot_zoom_btn.FlatAppearance.BorderColor = Color.Black
-            Refplot_unzoom_btn.FlatAppearance.BorderColor = Color.Black
+            Xplot_zoom_btn.FlatAppearance.BorderColor = Color.Black
+            Xplot_unzoom_btn.FlatAppearance.BorderColor = Color.Black
             btn_xplot_show_hide_data_panel.FlatAppearance.BorderColor = Color.Black
 
             ' No back colour is set here for the prospect button, because each inner branch sets
@@ -327,8 +327,8 @@ Partial Public Class Form2_xplot2
                 btn_highlight_on_main_chart1.BackColor = Color.AntiqueWhite
                 btn_chart2_draw_polygon.BackColor = Color.AntiqueWhite
                 btn_chart2_clear_polygon.BackColor = Color.AntiqueWhite
-                Refplot_zoom_btn.BackColor = Color.AntiqueWhite
-                Refplot_unzoom_btn.BackColor = Color.AntiqueWhite
+                Xplot_zoom_btn.BackColor = Color.AntiqueWhite
+                Xplot_unzoom_btn.BackColor = Color.AntiqueWhite
                 btn_show_prospect_polygon.BackColor = Color.AntiqueWhite
                 btn_xplot_show_hide_data_panel.BackColor = Color.AntiqueWhite
 
@@ -356,8 +356,8 @@ Partial Public Class Form2_xplot2
                 btn_highlight_on_main_chart1.BackColor = Color.White
                 btn_chart2_draw_polygon.BackColor = Color.White
                 btn_chart2_clear_polygon.BackColor = Color.White
-                Refplot_zoom_btn.BackColor = Color.White
-                Refplot_unzoom_btn.BackColor = Color.White
+                Xplot_zoom_btn.BackColor = Color.White
+                Xplot_unzoom_btn.BackColor = Color.White
                 btn_show_prospect_polygon.BackColor = Color.White
                 btn_xplot_show_hide_data_panel.BackColor = Color.White
 

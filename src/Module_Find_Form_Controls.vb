@@ -12,58 +12,58 @@ Module Module_Find_Form_Controls
         For Each c As Control In cont.Controls
 
             If TypeOf c Is TextBox Then
-                Dim ent3 As New ControlData With {
+                Dim entry As New ControlData With {
                 .ControlName = c.Name,
                 .ControlProperty = ("Text"),
                 .ActualControlData = (c.Text)}
-                EntityData_of_FormControls.Add(ent3)
+                EntityData_of_FormControls.Add(entry)
             ElseIf TypeOf c Is ComboBox Then
                 Dim cboInput As ComboBox = c
                 If Not IsNothing(cboInput.SelectedIndex) Then
                     ' SelectedIndex is stored as text, so an empty selection is recorded as "-1".
-                    Dim ent3 As New ControlData With {
+                    Dim entry As New ControlData With {
                         .ControlName = c.Name,
                         .ControlProperty = ("SelectedIndex"),
                         .ActualControlData = (cboInput.SelectedIndex.ToString)}
-                    EntityData_of_FormControls.Add(ent3)
+                    EntityData_of_FormControls.Add(entry)
                 End If
 
             ElseIf TypeOf c Is Label Then
                 Dim lblInput As Label = c
                 If Not IsNothing(lblInput.Text) Then
-                    Dim ent3 As New ControlData With {
+                    Dim entry As New ControlData With {
                    .ControlName = c.Name,
                    .ControlProperty = ("Text"),
                    .ActualControlData = (lblInput.Text)}
-                    EntityData_of_FormControls.Add(ent3)
+                    EntityData_of_FormControls.Add(entry)
 
                 End If
             ElseIf TypeOf c Is CheckBox Then
                 Dim chkInput As CheckBox = c
                 ' Only Enabled is recorded for check boxes, not whether they are checked.
-                Dim ent3 As New ControlData With {
+                Dim entry As New ControlData With {
                 .ControlName = c.Name,
                 .ControlProperty = ("Enabled"),
                 .ActualControlData = (chkInput.Enabled)}
-                EntityData_of_FormControls.Add(ent3)
+                EntityData_of_FormControls.Add(entry)
             ElseIf TypeOf c Is Button Then
                 Dim btnInput As Button = c
                 If Not IsNothing(btnInput.Enabled) Then
-                    Dim ent3 As New ControlData With {
+                    Dim entry As New ControlData With {
                   .ControlName = c.Name,
                   .ControlProperty = ("Enabled"),
                   .ActualControlData = (btnInput.Enabled)}
-                    EntityData_of_FormControls.Add(ent3)
+                    EntityData_of_FormControls.Add(entry)
 
                 End If
             ElseIf TypeOf c Is PictureBox Then
-                Dim btnInput As PictureBox = c
-                If Not IsNothing(btnInput.Enabled) Then
-                    Dim ent3 As New ControlData With {
+                Dim picInput As PictureBox = c
+                If Not IsNothing(picInput.Enabled) Then
+                    Dim entry As New ControlData With {
                   .ControlName = c.Name,
                   .ControlProperty = ("Enabled"),
-                  .ActualControlData = (btnInput.Enabled)}
-                    EntityData_of_FormControls.Add(ent3)
+                  .ActualControlData = (picInput.Enabled)}
+                    EntityData_of_FormControls.Add(entry)
 
                 End If
 
@@ -86,40 +86,40 @@ Module Module_Find_Form_Controls
         For Each c As Control In cont.Controls
 
             If TypeOf c Is TextBox Then
-                Dim ent3 As New ControlData With {
+                Dim entry As New ControlData With {
                 .ControlName = c.Name,
                 .ControlProperty = ("Enabled"),
                 .ActualControlData = (c.Enabled)}
-                EntityData_of_FormControls2.Add(ent3)
+                EntityData_of_FormControls2.Add(entry)
 
             ElseIf TypeOf c Is ComboBox Then
                 Dim cboInput As ComboBox = c
-                Dim ent3 As New ControlData With {
+                Dim entry As New ControlData With {
                 .ControlName = c.Name,
                 .ControlProperty = ("Enabled"),
                 .ActualControlData = (cboInput.Enabled)}
-                EntityData_of_FormControls2.Add(ent3)
+                EntityData_of_FormControls2.Add(entry)
             ElseIf TypeOf c Is CheckBox Then
                 Dim chkInput As CheckBox = c
                 ' Visible reads False while any parent is hidden, so the stored value depends on
                 ' when this runs.
                 If Not IsNothing(chkInput.Visible) Then
 
-                    Dim ent3 As New ControlData With {
+                    Dim entry As New ControlData With {
                 .ControlName = c.Name,
                 .ControlProperty = ("Visible"),
                 .ActualControlData = (chkInput.Visible)}
-                    EntityData_of_FormControls2.Add(ent3)
+                    EntityData_of_FormControls2.Add(entry)
                 End If
 
             ElseIf TypeOf c Is Label Then
                 Dim lblInput As Label = c
                 If Not IsNothing(lblInput.Enabled) Then
-                    Dim ent3 As New ControlData With {
+                    Dim entry As New ControlData With {
                   .ControlName = c.Name,
                   .ControlProperty = ("Enabled"),
                   .ActualControlData = (lblInput.Enabled)}
-                    EntityData_of_FormControls2.Add(ent3)
+                    EntityData_of_FormControls2.Add(entry)
                 End If
 
             ElseIf c.HasChildren Then

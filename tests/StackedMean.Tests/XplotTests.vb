@@ -72,10 +72,10 @@ Public Class XplotTests
                    Dim w = chart.ClientSize.Width, h = chart.ClientSize.Height
                    Dim span = Function() chart.ChartAreas(0).AxisX.PixelPositionToValue(w * 0.6) - chart.ChartAreas(0).AxisX.PixelPositionToValue(w * 0.4)
                    Dim whole = span()
-                   Xplot.Refplot_zoom_btn.PerformClick()
+                   Xplot.Xplot_zoom_btn.PerformClick()
                    Ui.Drag(chart, New Point(CInt(w * 0.3), CInt(h * 0.3)), New Point(CInt(w * 0.5), CInt(h * 0.5)))
                    Assert.True(span() < whole / 2)
-                   Xplot.Refplot_unzoom_btn.PerformClick()
+                   Xplot.Xplot_unzoom_btn.PerformClick()
                    Assert.Equal(whole, span(), 9)
                    Assert.False(chart.ChartAreas(0).AxisX.ScaleView.Zoomable)
                End Sub)

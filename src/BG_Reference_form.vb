@@ -66,11 +66,11 @@ Public Class BG_Reference_form
             Try
                 'Open and read the selected file. 
                 file_path = openfile_dialog.FileName()
-                Dim strFile As String
+                Dim file_lines As String() = IO.File.ReadAllLines(file_path)
 
                 ' This is the last data row index, not a count; e.g. 11 lines with a header gives
                 ' 9, for rows 0 to 9.
-                Dim fileNumberOfLines As Integer = IO.File.ReadAllLines(file_path).Length - 1
+                Dim fileNumberOfLines As Integer = file_lines.Length - 1
                 If openfile_dialog.FilterIndex = 1 Then
                     fileNumberOfLines -= 1
                 End If
@@ -91,13 +91,12 @@ Public Class BG_Reference_form
                 Dim y1_values As String
                 Dim y2_values As String
 
-                For Each strRow As String In IO.File.ReadAllLines(file_path)
-                    strFile = strRow
+                For Each strRow As String In file_lines
                     ' Every line, the header included, is split before the check, so each needs at
                     ' least three fields or the load fails.
-                    x_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(0)
-                    y1_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(1)
-                    y2_values = strFile.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(2)
+                    x_values = strRow.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(0)
+                    y1_values = strRow.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(1)
+                    y2_values = strRow.Split(myCharacters, StringSplitOptions.RemoveEmptyEntries)(2)
                     If openfile_dialog.FilterIndex = 1 And lines_read > 0 Then
                         myArray(ip, 0) = Double.Parse(x_values)
                         myArray(ip, 1) = Double.Parse(y1_values)
